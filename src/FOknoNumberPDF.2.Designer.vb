@@ -1,0 +1,57 @@
+Partial Class FOknoNumberPDF
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents MnuAbout As ToolStripMenuItem
+    Public WithEvents MnuLang As ToolStripMenuItem
+    Friend WithEvents MnuLangCombo As ToolStripComboBox
+    Public WithEvents MnuExit As ToolStripMenuItem
+    Public WithEvents Button_VibratFaili As Button
+    Public WithEvents Button_DobavitPapku As Button
+    Public WithEvents Button_DeleteAll As Button
+    Public WithEvents Check_VlozeniiPapki As CheckBox
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents FlowLayoutPanel2 As FlowLayoutPanel
+    Friend WithEvents MSG0006 As Label
+    Friend WithEvents MSG0007 As Label
+    Friend WithEvents MSG0008 As Label
+    Friend WithEvents MSG0009 As Label
+    Friend WithEvents MSG0010 As Label
+    Friend WithEvents MSG0013 As Label
+    Friend WithEvents MSG0014 As Label
+    Public WithEvents TXT_TablPageCount As Label
+    Public WithEvents TXT_TablNomer As Label
+    Public WithEvents TXT_TablPut As Label
+    Public WithEvents TXT_TablName As Label
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel0 As TableLayoutPanel
+    Friend WithEvents PictureParent As Panel
+    Public WithEvents MnuFile As ToolStripMenuItem
+    Public WithEvents MnuAddFile As ToolStripMenuItem
+    Public WithEvents MnuAddFolder As ToolStripMenuItem
+    Public WithEvents MnuSeparator1 As ToolStripSeparator
+    Public WithEvents MnuDelete As ToolStripMenuItem
+    Public WithEvents MnuDeleteAll As ToolStripMenuItem
+    Public WithEvents MnuSeparator2 As ToolStripSeparator
+    Public WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents PictureThumbo As Panel
+    Friend WithEvents Button_Number As RadioButton
+    Friend WithEvents Button_Rotate As RadioButton
+    Friend WithEvents Button_Merge As RadioButton
+    Friend WithEvents Button_Split As RadioButton
+    Friend WithEvents Button_Delete As RadioButton
+    Friend WithEvents Button_Export As RadioButton
+    Friend WithEvents Button_Layer As RadioButton
+    Friend WithEvents Button_Scale As RadioButton
+    Friend WithEvents Button_Option As RadioButton
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel5 As TableLayoutPanel
+    Public WithEvents Button_FDownStroka As Button
+    Public WithEvents Button_FUpStroka As Button
+    Public WithEvents Button_DownStroka As Button
+    Public WithEvents Button_DeleteStroka As Button
+    Public WithEvents Button_UpStroka As Button
+    Friend WithEvents TableLayoutPanel6 As TableLayoutPanel
+    Friend WithEvents TableLayoutPanel7 As TableLayoutPanel
+End Class

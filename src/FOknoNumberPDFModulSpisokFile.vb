@@ -1,0 +1,38 @@
+Module FOknoNumberPDFModulSpisokFile
+
+    Public Sub SubOpenSpisok()
+
+    End Sub
+    Public Sub SubSaveSpisok()
+
+    End Sub
+
+
+    Private Function FunctionDialogOpenFail() As String
+        On Error Resume Next
+        Dim MFOpenFileDialog As New OpenFileDialog
+        With MFOpenFileDialog
+            .Filter = Unicode_ProverkaProv
+            .Multiselect = False
+        End With
+        FunctionDialogOpenFail = ""
+        If MFOpenFileDialog.ShowDialog() = DialogResult.OK Then
+            FunctionDialogOpenFail = MFOpenFileDialog.FileNames(0)
+        End If
+
+    End Function
+
+    Private Function FunctionDialogSaveFail(NameFile As String) As String
+        On Error Resume Next
+        Dim MFOpenFileDialog As New SaveFileDialog
+        With MFOpenFileDialog
+            .Filter = Unicode_ProverkaProv
+            .FileName = NameFile
+        End With
+        FunctionDialogSaveFail = ""
+        If MFOpenFileDialog.ShowDialog() = DialogResult.OK Then
+            FunctionDialogSaveFail = MFOpenFileDialog.FileNames(0)
+        End If
+    End Function
+
+End Module

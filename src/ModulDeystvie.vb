@@ -1,0 +1,45 @@
+Module ModulDeystvie
+
+    Public Sub SubStartDeystvie(ByVal PolniiPutFail As String)
+
+        On Error Resume Next
+
+        Dim readFile As Integer
+        Dim Znachenie As Integer
+
+        readFile = PDFLib.LoadFromFile(PolniiPutFail, Password)
+
+        If readFile = 0 Then
+            MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            Exit Sub
+        End If
+
+        If FOknoParentNastroika.Check_DeystvieZamenaFont.Checked = True Then
+            Znachenie = PDFLib.ReplaceFonts(Colichestvo10)
+            MsgBox(Znachenie)
+        End If
+        Znachenie = PDFLib.CompressContent
+        MsgBox(Znachenie)
+        Znachenie = PDFLib.CompressImages(Colichestvo1)
+        MsgBox(Znachenie)
+        Znachenie = PDFLib.CompressFonts(Colichestvo1)
+        MsgBox(Znachenie)
+        Znachenie = PDFLib.SaveToFile(PolniiPutFail)
+        MsgBox(Znachenie)
+        PDFLib.RemoveDocument(readFile)
+        PDFLib.RemoveDocument(PDFLib.SelectedDocument)
+
+    End Sub
+
+    Public Sub SubStartTransformation(ByRef FileName As String)
+
+        On Error Resume Next
+
+        Dim Output As String = FileName & FormatPDFA
+        Dim Compatibility As Integer = Colichestvo1
+        Dim Flags As Integer = Colichestvo0
+        PDFLib.TransformFile(FileName, Zera2, Output, Compatibility, Flags)
+
+    End Sub
+
+End Module
