@@ -1,0 +1,77 @@
+Imports System.Globalization
+
+Module ModulAPI
+
+    Public PutPapkaSaveOpenINI As String = ""
+    Public PutPapkaProfil As String = ""
+    Public FilePolniiPutLang As String = ""
+
+    ' Imena i znachenia, kotorie chitaiut moduli programmi
+    Public Const Temer2 As String = "吒吴吱"
+    Public Const Temer6 As String = "open"
+    Public Const Temer7 As String = ""
+    Public Const Zera1 As String = "\"
+    Public Const Zera2 As String = ""
+    Public Const FilePDF As String = ".pdf"
+    Public Const FilePDF1 As String = ""
+    Public Const FormatPDFA As String = "_PDFA.pdf"
+    Public Const FilterSaveAsPDF As String = "PDF (*.pdf)|*.pdf"
+    Public Const Unicode_ProverkaProv As String = "All files (*.*)|*.*"
+    Public Const Password As String = ""
+    Public Const Colichestvo0 As Integer = 0
+    Public Const Colichestvo1 As Integer = 1
+    Public Const Colichestvo10 As Integer = 10
+    Public Const NazvanieFailDA As String = "DA"
+    Public Const NameMsgXline As String = "Error"
+    Public Const MSGNumberSystem000139 As String = " 000139, code "
+    Public Const MSGNumberSystem000140 As String = " 000140, code "
+    Public Const MSGNumberSystem000141 As String = ". "
+    Public Const MSGNumberSystem000143 As String = " 000143, code "
+    Public Const PutINIFileProgramm As String = "NumberPDF.ini"
+
+    ' FOknoParentScaleModulINI
+    Public Const MEN As String = "FOknoParentScale.ini"
+    Public Const KNF As String = "FOknoParentScale"
+    Public Const CNT1 As String = "Option_FileAll"
+    Public Const KFR1 As String = "Option_FileActiv"
+    Public Const CNT2 As String = "Option_AllPage"
+    Public Const KFR2 As String = "Option_ViborPage"
+    Public Const TFR1 As String = "Text_ViborPage"
+    Public Const Cmpt As String = "Combo_ScaleFormat"
+    Public Const chkB As String = "Check_ScaleCenter"
+
+    ' FOknoParentExportModulINI
+    Public Const ProfilOknoParentExportIniПуть As String = "FOknoParentExport.ini"
+    Public Const ProfilOknoParentExportIniПутьСтруктура As String = "FOknoParentExport"
+    Public Const ProfilOknoParentExportFileAllПутьИмя As String = "Option_FileAll"
+    Public Const ProfilOknoParentExportFileActivПутьИмя As String = "Option_FileActiv"
+    Public Const ProfilOknoParentExportAllPageПутьИмя As String = "Option_AllPage"
+    Public Const ProfilOknoParentExportViborPageПутьИмя As String = "Option_ViborPage"
+    Public Const ProfilOknoParentExportViborPageStringПутьИмя As String = "Text_ViborPage"
+    Public Const ProfilOknoParentExportExportBMPПутьИмя As String = "Option_ExportBMP"
+    Public Const ProfilOknoParentExportExportJPEGПутьИмя As String = "Option_ExportJPEG"
+    Public Const ProfilOknoParentExportExportWMFПутьИмя As String = "Option_ExportWMF"
+    Public Const ProfilOknoParentExportExportEMFПутьИмя As String = "Option_ExportEMF"
+    Public Const ProfilOknoParentExportExportEPSПутьИмя As String = "Option_ExportEPS"
+    Public Const ProfilOknoParentExportExportPNGПутьИмя As String = "Option_ExportPNG"
+    Public Const ProfilOknoParentExportExportGIFПутьИмя As String = "Option_ExportGIF"
+    Public Const ProfilOknoParentExportExportTIFFПутьИмя As String = "Option_ExportTIFF"
+    Public Const ProfilOknoParentExportKachestvoСлайдПутьИмя As String = "Slider_KachestvoExport"
+
+    ' Razdelitel drobnoi chasti - zapiataia?
+    Public Sub UstanovitRazdelitel()
+        RazdelitelTochZapiat = (CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator = ",")
+    End Sub
+
+    Public Function GetBit3264() As String
+        If IntPtr.Size = 8 Then Return "64"
+        Return "32"
+    End Function
+
+    ' Papka dlia sohranenia nastroek
+    Public Sub PutiFailovSohranenia()
+        PutPapkaSaveOpenINI = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & NamePapkaINISaveOpen & Zera1
+        UnicodeSozdatFolder(PutPapkaSaveOpenINI)
+    End Sub
+
+End Module
