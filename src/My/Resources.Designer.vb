@@ -27,7 +27,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property EXIT() As System.Drawing.Bitmap
+        Friend ReadOnly Property [EXIT]() As System.Drawing.Bitmap
             Get
                 Return CType(ResourceManager.GetObject("EXIT", resourceCulture), System.Drawing.Bitmap)
             End Get

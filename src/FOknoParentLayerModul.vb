@@ -1,0 +1,119 @@
+Module FOknoParentLayerModul
+
+    Private ProverkaSaveAsJob As Boolean
+    Private NameSaveNewFile As String
+
+    Public Sub SubStartLayer(ByVal LayerSaveAs As Boolean)
+        On Error Resume Next
+        SubStartJobPDF(FOknoParentLayer.Option_FileAll.Checked, LayerSaveAs, AddressOf SubLayer)
+    End Sub
+
+    ' Одно действие над слоями открытого документа.
+    Private Sub SubLayer()
+        On Error Resume Next
+        Dim CountLayer As Integer = PDFLib.OptionalContentGroupCount
+        Dim CountPage As Integer = PDFLib.PageCount
+        Dim ID As Integer
+        FOknoNumberPDF.ProgressBar.Maximum = CountLayer
+        With FOknoParentLayer
+            Dim NameLayer As String = If(.Option_LayerPereimenovat.Checked, .Text_LayerOldName.Text, .Text_LayerName.Text)
+            Call SubPolusitStrokuNomerovTolkoStranici(.Text_ViborPage.Text)
+            For idx As Integer = CountLayer To 1 Step -1
+                If PrervatProverka() = True Then Exit For
+                FOknoNumberPDF.ProgressBar.Value = CountLayer - idx
+                ID = PDFLib.GetOptionalContentGroupID(idx)
+                If .Check_LayerALL.Checked = False AndAlso PDFLib.GetOptionalContentGroupName(ID) <> NameLayer Then Continue For
+                If .Option_ViborPage.Checked = True AndAlso FunctionLayerNaStranicah(ID, CountPage) = False Then Continue For
+                If .Option_VidimostON.Checked Then PDFLib.SetOptionalContentGroupVisible(ID, 1)
+                If .Option_VidimostOFF.Checked Then PDFLib.SetOptionalContentGroupVisible(ID, 0)
+                If .Option_ZablokON.Checked Then PDFLib.SetOptionalContentGroupLocked(ID, 1)
+                If .Option_ZablokOFF.Checked Then PDFLib.SetOptionalContentGroupLocked(ID, 0)
+                If .Option_LayerDelete.Checked Then PDFLib.DeleteOptionalContentGroup(ID)
+                If .Option_LayerPereimenovat.Checked Then PDFLib.SetOptionalContentGroupName(ID, .Text_LayerNewName.Text)
+            Next
+        End With
+    End Sub
+
+    ' Есть ли слой на выбранных страницах.
+    Private Function FunctionLayerNaStranicah(ByVal ID As Integer, ByVal CountPage As Integer) As Boolean
+        For idx As Integer = 1 To CountPage
+            If FunctionGetTolkoStranici(idx) = True Then
+                PDFLib.SelectPage(idx)
+                If PDFLib.PageHasOptionalContentGroup(ID) <> 0 Then Return True
+            End If
+        Next
+        Return False
+    End Function
+
+    ' Общий ход работы (слои, масштаб): файлы, открытие, Job, сохранение, сообщения.
+    Public Sub SubStartJobPDF(ByVal FileAll As Boolean, ByVal JobSaveAs As Boolean, ByVal Job As Action)
+        On Error Resume Next
+        SubGetParamSaveAs()
+        ProverkaSaveAsJob = False
+        With FOknoNumberPDF.Tablica
+            Dim Pervaia As Integer = 0, Posledniaia As Integer = .RowCount - 1
+            If FileAll = False Then Pervaia = .CurrentCell.RowIndex : Posledniaia = Pervaia
+            For tstr As Integer = Pervaia To Posledniaia
+                If PrervatProverka() = True Then Exit For
+                If FileAll = True Then Call SubVidelitStroku(FOknoNumberPDF.Tablica, tstr)
+                Call SubJobFile(.Item(StolbecName, tstr).Value, .Item(StolbecFullPut, tstr).Value, JobSaveAs, Job)
+            Next
+        End With
+        FOknoNumberPDF.ProgressBar.Value = 0
+        FOknoNumberPDF.ProgressBar.Visible = False
+        If ProverkaSaveAsJob = True Then
+            If FOknoParentNastroika.Check_ShowMsgOpenFolder.Checked = True Then
+                If MsgBox(FOknoNumberPDF.MSG0026.Text, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, NamePrograma) = MsgBoxResult.Yes Then
+                    UnicodeOpenFileFolder(NameSaveNewFile)
+                End If
+            ElseIf FOknoParentNastroika.Check_ShowMsgJob.Checked = True Then
+                MsgBox(FOknoNumberPDF.MSG0025.Text, MsgBoxStyle.Information, NamePrograma)
+            End If
+            If FOknoNumberPDF.Check_OpenFolderPosle.Checked = True And FOknoParentNastroika.Check_ShowMsgOpenFolder.Checked = False Then
+                UnicodeOpenFileFolder(NameSaveNewFile)
+            End If
+        End If
+    End Sub
+
+    Private Sub SubJobFile(ByVal PDFNameFile As String, ByVal PDFPolniiPutFail As String, ByVal JobSaveAs As Boolean, ByVal Job As Action)
+        On Error Resume Next
+        Dim readFile As Integer = PDFLib.LoadFromFile(PDFPolniiPutFail, Password)
+        If readFile = 0 Then
+            MsgBox(NameMsgXline & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            Exit Sub
+        End If
+        FOknoNumberPDF.ProgressBar.Value = 0
+        FOknoNumberPDF.ProgressBar.Visible = True
+        Job()
+        If PrervatProverka() = False Then
+            FOknoNumberPDF.ProgressBar.Value = 0
+            FOknoNumberPDF.ProgressBar.Visible = False
+            Call AddProgressText(FOknoNumberPDF.MSG0011.Text)
+            Call SubSaveJobPDF(PDFNameFile, PDFPolniiPutFail, JobSaveAs)
+        End If
+        PDFLib.RemoveDocument(readFile)
+    End Sub
+
+    Private Sub SubSaveJobPDF(ByVal PDFNameFile As String, ByVal PDFPolniiPutFail As String, ByVal JobSaveAs As Boolean)
+        On Error Resume Next
+        Dim PutSaveKak As String = System.IO.Path.GetDirectoryName(PDFPolniiPutFail)
+        If JobSaveAs = True Then
+            Dim FileWer As New SaveFileDialog With {.FileName = PDFNameFile, .InitialDirectory = PutSaveKak, .Filter = FilterSaveAsPDF}
+            ProverkaSaveAsJob = (FileWer.ShowDialog = Windows.Forms.DialogResult.OK)
+            If ProverkaSaveAsJob = False Then Exit Sub
+            PutSaveKak = FileWer.FileName
+        ElseIf ParamSaveAs.SaveKuda = 4 Then
+            PutSaveKak = PDFPolniiPutFail
+        Else
+            If ParamSaveAs.SaveKuda = 2 Then PutSaveKak = ParamSaveAs.FolderSaveKuda
+            If ParamSaveAs.SaveKuda = 3 Then PutSaveKak = PutSaveKak & Zera1 & ParamSaveAs.SubFolderSaveKuda
+            If UnicodeNaitiPapku(PutSaveKak) = False Then Call UnicodeSozdatFolder(PutSaveKak)
+            PutSaveKak = PutSaveKak & Zera1 & System.IO.Path.GetFileNameWithoutExtension(PDFNameFile) & FilePDF1
+            PutSaveKak = ProverkaEstFileToNomer(PutSaveKak & FilePDF, PutSaveKak)
+        End If
+        PDFLib.SaveToFile(PutSaveKak)
+        NameSaveNewFile = PutSaveKak
+        ProverkaSaveAsJob = True
+    End Sub
+
+End Module
