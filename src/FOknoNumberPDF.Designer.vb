@@ -81,6 +81,18 @@ Partial Class FOknoNumberPDF
         Me.PicVibranaya = New System.Windows.Forms.PictureBox()
         Me.ToolStripButton2 = New System.Windows.Forms.ToolStripSeparator()
         Me.LblMestokarti = New System.Windows.Forms.ToolStripLabel()
+        Me.MnuFile = New System.Windows.Forms.ToolStripMenuItem("File")
+        Me.MnuAddFile = New System.Windows.Forms.ToolStripMenuItem("Add files...")
+        Me.MnuAddFolder = New System.Windows.Forms.ToolStripMenuItem("Add folder...")
+        Me.MnuSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MnuDelete = New System.Windows.Forms.ToolStripMenuItem("Delete selected rows")
+        Me.MnuDeleteAll = New System.Windows.Forms.ToolStripMenuItem("Clear the list")
+        Me.MnuSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.MnuExit = New System.Windows.Forms.ToolStripMenuItem("Exit")
+        Me.MnuProfilAdd = New System.Windows.Forms.ToolStripMenuItem("Save as new profile...")
+        Me.MnuProfilDelete = New System.Windows.Forms.ToolStripMenuItem("Delete the profile")
+        Me.MnuAbout = New System.Windows.Forms.ToolStripMenuItem("About")
+        Me.MnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuAddFile, Me.MnuAddFolder, Me.MnuSeparator1, Me.MnuDelete, Me.MnuDeleteAll, Me.MnuSeparator2, Me.MnuExit})
         Me.MenuStrip.SuspendLayout()
         Me.ToolStrip.SuspendLayout()
         DirectCast(Me.PicVibranaya, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -90,7 +102,7 @@ Partial Class FOknoNumberPDF
         '
         Me.MenuStrip.GripMargin = New System.Windows.Forms.Padding(2)
         Me.MenuStrip.ImageScalingSize = New System.Drawing.Size(20, 20)
-        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuFail, Me.MnuNastroiki, Me.MnuVid, Me.MnuVlevieMenu, Me.MnuPomosch, Me.BitToolStripMenuItem})
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuFile, Me.MnuNastroiki, Me.MnuPomosch, Me.BitToolStripMenuItem})
         resources.ApplyResources(Me.MenuStrip, "MenuStrip")
         Me.MenuStrip.Name = "MenuStrip"
         '
@@ -180,7 +192,7 @@ Partial Class FOknoNumberPDF
         '
         'MnuProfil
         '
-        Me.MnuProfil.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuNovProf, Me.MnuRedaktProf})
+        Me.MnuProfil.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuProfilAdd, Me.MnuProfilDelete})
         resources.ApplyResources(Me.MnuProfil, "MnuProfil")
         Me.MnuProfil.Name = "MnuProfil"
         '
@@ -223,7 +235,7 @@ Partial Class FOknoNumberPDF
         '
         'MnuPomosch
         '
-        Me.MnuPomosch.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuHelp, Me.ToolStripMenuItem23, Me.MnuNovosti, Me.ToolStripMenuItem28, Me.MnuProverObnovlenia, Me.ToolStripMenuItem20, Me.MnuOProgramme})
+        Me.MnuPomosch.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MnuAbout})
         Me.MnuPomosch.Name = "MnuPomosch"
         resources.ApplyResources(Me.MnuPomosch, "MnuPomosch")
         '
@@ -403,9 +415,114 @@ Partial Class FOknoNumberPDF
         'FOknoNumberPDF
         '
         resources.ApplyResources(Me, "$this")
+        '
+        'Instrumenti, tablica failov, mesto sohranenia, soobshenia
+        '
+        Dim Instrumenti() As String = {"Number", "Rotate", "Merge", "Split", "Delete pages", "Export", "Layers", "Scale", "Settings"}
+        Dim Knopki(8) As RadioButton
+        For i As Integer = 0 To 8
+            Knopki(i) = Polozhit(Of RadioButton)(Instrumenti(i), 6, 32 + i * 33, 104, 30)
+            Knopki(i).Appearance = Appearance.Button
+            Knopki(i).TextAlign = ContentAlignment.MiddleCenter
+        Next
+        Me.Button_Number = Knopki(0)
+        Me.Button_Rotate = Knopki(1)
+        Me.Button_Merge = Knopki(2)
+        Me.Button_Split = Knopki(3)
+        Me.Button_Delete = Knopki(4)
+        Me.Button_Export = Knopki(5)
+        Me.Button_Layer = Knopki(6)
+        Me.Button_Scale = Knopki(7)
+        Me.Button_Option = Knopki(8)
+        Me.ThumboPDF = Polozhit(Of ThumboPDF)("", 6, 334, 104, 150)
+        Me.PictureParent = Polozhit(Of Panel)("", 116, 32, 296, 490)
+        Me.PictureParent.BorderStyle = BorderStyle.FixedSingle
+        Me.Button_VibratFaili = Polozhit(Of Button)("Add files", 418, 30, 90, 26)
+        Me.Button_DobavitPapku = Polozhit(Of Button)("Add folder", 512, 30, 90, 26)
+        Me.Check_VlozeniiPapki = Polozhit(Of CheckBox)("With subfolders", 608, 32, 130, 22)
+        Me.Button_DeleteStroka = Polozhit(Of Button)("Delete", 744, 30, 80, 26)
+        Me.Button_DeleteAll = Polozhit(Of Button)("Clear", 828, 30, 86, 26)
+        Me.Tablica = Polozhit(Of DataGridView)("", 418, 62, 440, 318)
+        Me.Tablica.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
+        Me.Tablica.AllowUserToAddRows = False
+        Me.Tablica.AllowDrop = True
+        Me.Tablica.ReadOnly = True
+        Me.Tablica.RowHeadersVisible = False
+        Me.Tablica.SelectionMode = DataGridViewSelectionMode.FullRowSelect
+        Me.Tablica.Columns.Add("StolbecNomer", "No.")
+        Me.Tablica.Columns.Add("StolbecName", "File")
+        Me.Tablica.Columns.Add("StolbecPageCount", "Pages")
+        Me.Tablica.Columns.Add("StolbecFullPut", "Path")
+        Me.Tablica.Columns.Add("StolbecTablFileDA", "")
+        Me.Tablica.Columns(0).Width = 40
+        Me.Tablica.Columns(1).Width = 150
+        Me.Tablica.Columns(2).Width = 50
+        Me.Tablica.Columns(3).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        Me.Tablica.Columns(4).Visible = False
+        Me.Button_FUpStroka = Polozhit(Of Button)("Top", 862, 62, 52, 26)
+        Me.Button_UpStroka = Polozhit(Of Button)("Up", 862, 92, 52, 26)
+        Me.Button_DownStroka = Polozhit(Of Button)("Down", 862, 122, 52, 26)
+        Me.Button_FDownStroka = Polozhit(Of Button)("Bottom", 862, 152, 52, 26)
+        For Each Knopka As Button In {Me.Button_FUpStroka, Me.Button_UpStroka, Me.Button_DownStroka, Me.Button_FDownStroka, Me.Button_DeleteAll}
+            Knopka.Anchor = AnchorStyles.Top Or AnchorStyles.Right
+        Next
+        Me.Frame_Save = Polozhit(Of GroupBox)("Save", 418, 386, 496, 136)
+        Me.Frame_Save.Anchor = AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
+        Me.Option_SaveVozle = Polozhit(Of RadioButton)("Next to the file", 10, 18, 230, 20, Me.Frame_Save)
+        Me.Option_SaveVozle.Checked = True
+        Me.Option_SaveZamenitFile = Polozhit(Of RadioButton)("Replace the file", 10, 40, 230, 20, Me.Frame_Save)
+        Me.Option_SaveSubFolderNameFile = Polozhit(Of RadioButton)("Subfolder named after the file", 10, 62, 230, 20, Me.Frame_Save)
+        Me.Option_SaveSubFolder = Polozhit(Of RadioButton)("Subfolder:", 250, 18, 96, 20, Me.Frame_Save)
+        Me.Text_SubFolderSaveKuda = Polozhit(Of TextBox)("NumberPDF", 350, 17, 136, 20, Me.Frame_Save)
+        Me.Option_SaveFolder = Polozhit(Of RadioButton)("Folder:", 10, 84, 80, 20, Me.Frame_Save)
+        Me.Text_FolderSaveKuda = Polozhit(Of TextBox)("", 92, 83, 358, 20, Me.Frame_Save)
+        Me.Button_ViborSaveKuda = Polozhit(Of Button)("...", 454, 82, 32, 22, Me.Frame_Save)
+        Me.Check_OpenFolderPosle = Polozhit(Of CheckBox)("Open the folder afterwards", 10, 108, 300, 20, Me.Frame_Save)
+        Me.Text_FolderSaveKuda.Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
+        Me.Button_ViborSaveKuda.Anchor = AnchorStyles.Top Or AnchorStyles.Right
+        Me.ProgressBar = Polozhit(Of ProgressBar)("", 614, 3, 300, 18)
+        Me.ProgressBar.Anchor = AnchorStyles.Top Or AnchorStyles.Right
+        Me.ProgressBar.Visible = False
+        Me.Label1 = Polozhit(Of Label)("", 0, 0, 300, 18, Me.ProgressBar)
+        Me.Label1.Dock = DockStyle.Fill
+        Me.Label1.BackColor = Color.Transparent
+        Me.Label1.TextAlign = ContentAlignment.MiddleCenter
+        Me.MSG0001 = Soobshenie("New profile")
+        Me.MSG0002 = Soobshenie("Name of the profile:")
+        Me.MSG0003 = Soobshenie("No profile is chosen.")
+        Me.MSG0004 = Soobshenie("Delete the chosen profile?")
+        Me.MSG0005 = Soobshenie("A profile of this name exists. Replace it?")
+        Me.MSG0006 = Soobshenie("A new version of the program is out.")
+        Me.MSG0007 = Soobshenie("Open the download page?")
+        Me.MSG0008 = Soobshenie("The program is up to date.")
+        Me.MSG0009 = Soobshenie("Files")
+        Me.MSG0010 = Soobshenie("Pages")
+        Me.MSG0011 = Soobshenie("Saving...")
+        Me.MSG0012 = Soobshenie("Stopped.")
+        Me.MSG0013 = Soobshenie("The file list is empty.")
+        Me.MSG0014 = Soobshenie("Choose a file in the list.")
+        Me.MSG0015 = Soobshenie("The file can't be read.")
+        Me.MSG0016 = Soobshenie("Choose a folder")
+        Me.MSG0017 = Soobshenie("Choose files")
+        Me.MSG0018 = Soobshenie("Numbering is done.")
+        Me.MSG0019 = Soobshenie("Numbering is done. Open the folder?")
+        Me.MSG0020 = Soobshenie("The job is stopped.")
+        Me.MSG0021 = Soobshenie("The files are merged.")
+        Me.MSG0022 = Soobshenie("The files are merged. Open the folder?")
+        Me.MSG0023 = Soobshenie("The pages are rotated.")
+        Me.MSG0024 = Soobshenie("The pages are rotated. Open the folder?")
+        Me.MSG0025 = Soobshenie("The job is done.")
+        Me.MSG0026 = Soobshenie("The job is done. Open the folder?")
+        Me.MSG0027 = Soobshenie("The files are split.")
+        Me.MSG0028 = Soobshenie("The files are split. Open the folder?")
+        Me.MSG0029 = Soobshenie("The pages are exported.")
+        Me.MSG0030 = Soobshenie("The pages are exported. Open the folder?")
+        Me.MSG0031 = Soobshenie("The pages are scaled.")
+        Me.MSG0032 = Soobshenie("The pages are scaled. Open the folder?")
+        Me.MSGprochitano = Soobshenie("Read")
+        Me.StartPosition = FormStartPosition.CenterScreen
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.PicVibranaya)
-        Me.Controls.Add(Me.ToolStrip)
         Me.Controls.Add(Me.MenuStrip)
         Me.IsMdiContainer = True
         Me.MainMenuStrip = Me.MenuStrip
@@ -419,6 +536,21 @@ Partial Class FOknoNumberPDF
         Me.PerformLayout()
 
     End Sub
+
+    ' Element upravlenia s tekstom i mestom na forme (ili v Roditel)
+    Private Function Polozhit(Of T As {Control, New})(ByVal Text As String, ByVal X As Integer, ByVal Y As Integer, ByVal W As Integer, ByVal H As Integer, Optional ByVal Roditel As Control = Nothing) As T
+        Dim Element As New T
+        Element.Text = Text
+        Element.SetBounds(X, Y, W, H)
+        If Roditel Is Nothing Then Controls.Add(Element) Else Roditel.Controls.Add(Element)
+        Return Element
+    End Function
+
+    ' Skritaia nadpis' s tekstom soobshenia
+    Private Function Soobshenie(ByVal Text As String) As Label
+        Soobshenie = Polozhit(Of Label)(Text, 0, 0, 10, 10)
+        Soobshenie.Visible = False
+    End Function
 
     Public WithEvents MenuStrip As MenuStrip
     Public WithEvents MnuFail As ToolStripMenuItem

@@ -112,6 +112,109 @@ Public Class FOknoNumberPDF
     End Sub
 
 
+    Private Sub Button_Tool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Number.Click, Button_Rotate.Click, Button_Merge.Click, Button_Split.Click, Button_Delete.Click, Button_Export.Click
+        On Error Resume Next 'обработка ошибок
+        Dim Okno As Object = FOknoParentNumber
+        If sender Is Button_Rotate Then Okno = FOknoParentRotate
+        If sender Is Button_Merge Then Okno = FOknoParentMerge
+        If sender Is Button_Split Then Okno = FOknoParentSplit
+        If sender Is Button_Delete Then Okno = FOknoParentDelete
+        If sender Is Button_Export Then Okno = FOknoParentExport
+        ' zamenit' fail nel'zia dlia novih failov; podpapka s imenem faila - tol'ko dlia failov iz odnogo
+        Me.Option_SaveZamenitFile.Enabled = Not (sender Is Button_Merge Or sender Is Button_Split Or sender Is Button_Export)
+        Me.Option_SaveSubFolderNameFile.Enabled = (sender Is Button_Split Or sender Is Button_Export)
+        Me.PictureParent.Height = Okno.Height ' изменяю высоту панели
+        Okno.SubStartForm() 'запускаю вывод дочерней формы на нужный Panel
+    End Sub
+
+#End Region
+
+#Region "Spisok failov"
+
+    Private Sub Button_VibratFaili_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_VibratFaili.Click, MnuAddFile.Click
+        On Error Resume Next
+        SubTablDobavitFaili()
+    End Sub
+
+    Private Sub Button_DobavitPapku_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DobavitPapku.Click, MnuAddFolder.Click
+        On Error Resume Next
+        SubPoluchitVseFailiVPapke()
+    End Sub
+
+    Private Sub Tablica_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles Tablica.DragEnter
+        If e.Data.GetDataPresent(DataFormats.FileDrop) Then e.Effect = DragDropEffects.Copy
+    End Sub
+
+    Private Sub Tablica_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles Tablica.DragDrop
+        On Error Resume Next
+        SubTablDobavitFileDrop(e.Data.GetData(DataFormats.FileDrop))
+    End Sub
+
+    Private Sub Button_Stroka_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_DeleteStroka.Click, MnuDelete.Click, Button_DeleteAll.Click, MnuDeleteAll.Click, Button_UpStroka.Click, Button_DownStroka.Click, Button_FUpStroka.Click, Button_FDownStroka.Click
+        On Error Resume Next
+        If sender Is Button_DeleteStroka Or sender Is MnuDelete Then SubDeleteRows(Tablica)
+        If sender Is Button_DeleteAll Or sender Is MnuDeleteAll Then Tablica.Rows.Clear()
+        If sender Is Button_UpStroka Then SubUpRows(Tablica)
+        If sender Is Button_DownStroka Then SubDownRows(Tablica)
+        If sender Is Button_FUpStroka Then SubFullUpRows(Tablica)
+        If sender Is Button_FDownStroka Then SubFullDownRows(Tablica)
+        SubPereNumerovatStolbec(Tablica, StolbecNomer)
+        SubShowThumbo()
+    End Sub
+
+    Private Sub Tablica_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tablica.SelectionChanged
+        On Error Resume Next
+        Dim PutFile As String = ""
+        If Tablica.CurrentCell IsNot Nothing Then PutFile = Tablica.Item(StolbecFullPut, Tablica.CurrentCell.RowIndex).Value
+        If PutFile <> ThumboPDF.FileName Then SubShowThumbo()
+    End Sub
+
+#End Region
+
+#Region "Profili, vihod, o programme"
+
+    Private ImiaProfil As String = "" 'profil', nastroiki kotorogo seichas v oknah
+
+    Private Sub MnuProfilAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuProfilAdd.Click
+        On Error Resume Next
+        SubAddProfil()
+    End Sub
+
+    Private Sub MnuProfilDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuProfilDelete.Click
+        On Error Resume Next
+        SubDeleteProfil()
+    End Sub
+
+    Private Sub MnuProfilCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuProfilCombo.SelectedIndexChanged
+        On Error Resume Next
+        If MnuProfilCombo.SelectedIndex < 0 Then Exit Sub
+        If MoznoIzmenitProfil Then
+            SubSaveProfil(ImiaProfil)
+            SubGetProfil(CStr(MnuProfilCombo.SelectedItem), True)
+        End If
+        ImiaProfil = CStr(MnuProfilCombo.SelectedItem)
+    End Sub
+
+    Private Sub MnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuExit.Click
+        On Error Resume Next
+        SubSaveProfil(ImiaProfil)
+        SubSohranitINIProfilName()
+        SubSohranitNastroikiOknoXYForm()
+        ExitProgram = True
+        Me.Close()
+    End Sub
+
+    Private Sub MnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuAbout.Click
+        On Error Resume Next
+        FOknoOProgramme.Show(Me)
+    End Sub
+
+    Private Sub FOknoNumberPDF_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        On Error Resume Next
+        SubSaveKuda()
+        SubShowThumbo()
+    End Sub
+
 #End Region
 
     <System.Diagnostics.DebuggerNonUserCode()>

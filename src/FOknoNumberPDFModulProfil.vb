@@ -43,7 +43,7 @@ Metka1:
                 Dim ZapretBuq() As String = {"紣", "疼", "믆", "መ", "۲", "漹", "뮖", "ﶽ", "㌊"}
                 Dim ZapastZapret As Boolean = False
                 For BuqIndex As Integer = 0 To UBound(ZapretBuq)
-                    If InStr(1, NewName, ZapretBuq(BuqIndex), vbTextCompare) > 0 Then ZapastZapret = True
+                    If InStr(1, NewName, ZapretBuq(BuqIndex), vbBinaryCompare) > 0 Then ZapastZapret = True
                 Next
                 If ZapastZapret = True Then
                     MsgBox("For folder created profiles, prohibited characters cannot be used as follows: , " & " / " & vbNewLine & "  : * ? "" <> | ", MsgBoxStyle.Information, NamePrograma)
@@ -78,7 +78,6 @@ Metka1:
             Else
                 Dim ComboIndex As Integer = 0
                 ComboIndex = .MnuProfilCombo.SelectedIndex()
-                .MnuProfilCombo.Items.RemoveAt(ComboIndex)
                 .MnuProfilCombo.Items.RemoveAt(ComboIndex)
                 SubDeleteSectionINI(PutFILE, "ỆỢỿỹỀỮỽỴỂỡỻỳỿỻ")
                 .MnuProfilCombo.SelectedIndex = 0

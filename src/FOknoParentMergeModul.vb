@@ -86,7 +86,7 @@ Module FOknoParentMergeModul
         Dim OriginalPath As String = SavePoliePut
 
         SaveNameFile = OriginalPath & SaveRazdel & "Merge.pdf"
-        SaveNameFile = ProverkaEstFileToNomer(SaveNameFile, OriginalPath & SaveRazdel)
+        SaveNameFile = ProverkaEstFileToNomer(SaveNameFile, OriginalPath & SaveRazdel & "Merge")
 
         If FOknoParentMerge.Option_AlgoritmStandart.Checked = True Then
             PDFLib.MergeFileList("NumberPDF_Group", SaveNameFile)

@@ -4,6 +4,186 @@ Partial Class FOknoParentNumber
 	Inherits System.Windows.Forms.Form
 
 #Region "Код, автоматически созданный конструктором форм Windows "
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+		Me.SSTabNomer = New TabControl With {.Location = New Point(4, 4), .Size = New Size(300, 452)}
+		Me.SSTab1 = New TabPage With {.Text = "Numbers"}
+		Me.SSTab2 = New TabPage With {.Text = "Text"}
+		Me.SSTab3 = New TabPage With {.Text = "Background"}
+		'SSTab1: files, pages, position and margins, numbering
+		Me.Frame1 = Grp("Files", 4, 2, 282, 40)
+		Me.Option_FileAll = Opt("All files", 8, 16, True)
+		Me.Option_FileActiv = Opt("Active file", 140, 16)
+		Me.Frame_Diapozon = Grp("Pages", 4, 44, 282, 40)
+		Me.Option_AllPage = Opt("All", 8, 16, True)
+		Me.Option_NeChetniePage = Opt("Odd", 96, 16)
+		Me.Option_ChetniePage = Opt("Even", 184, 16)
+		Me.Frame_Pozicia = Grp("Position and margins", 4, 86, 282, 104)
+		Me.Panel1 = New Panel With {.Location = New Point(8, 18), .Size = New Size(80, 80), .BorderStyle = BorderStyle.FixedSingle}
+		Me.Option_UgolLevVerh = Opt("", 2, 2)
+		Me.Option_UgolCentrVerh = Opt("", 30, 2)
+		Me.Option_UgolPravVerh = Opt("", 58, 2)
+		Me.Option_UgolLevCentr = Opt("", 2, 30)
+		Me.Option_UgolPravCentr = Opt("", 58, 30)
+		Me.Option_UgolLevNiz = Opt("", 2, 58)
+		Me.Option_UgolCentrNiz = Opt("", 30, 58)
+		Me.Option_UgolPravNiz = Opt("", 58, 58, True)
+		Me.Label_PoleLevoe = Lbl("Left", 96, 20)
+		Me.Text_PoleLevoe = Txt(140, 17, 44, "10")
+		Me.Label_PolePravoe = Lbl("Right", 190, 20)
+		Me.Text_PolePravoe = Txt(232, 17, 44, "10")
+		Me.Label_PoleVerh = Lbl("Top", 96, 46)
+		Me.Text_PoleVerh = Txt(140, 43, 44, "10")
+		Me.Label_PoleNiz = Lbl("Bottom", 190, 46)
+		Me.Text_PoleNiz = Txt(232, 43, 44, "10")
+		Me.Label_EdIzmerenia = Lbl("Units", 96, 72)
+		'Combo_EdIzmerenia: index 0 mm, 1 cm, 2 inch, 3 pt
+		Me.Combo_EdIzmerenia = New ComboBox With {.Location = New Point(140, 69), .Width = 70, .DropDownStyle = ComboBoxStyle.DropDownList}
+		Me.Combo_EdIzmerenia.Items.AddRange(New Object() {"mm", "cm", "inch", "pt"})
+		Me.GroupBox1 = Grp("Place", 4, 192, 140, 62)
+		Me.Option_TextPositionUgol = Opt("In the corner", 8, 16, True)
+		Me.Option_TextPositionCentr = Opt("On the edge", 8, 38)
+		Me.GroupBox2 = Grp("Alignment", 148, 192, 138, 62)
+		Me.TableLayoutPanel1 = New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 2, .RowCount = 2}
+		Me.Option_ViravTextAuto = Opt("Auto", 0, 0, True)
+		Me.Option_ViravTextLeft = Opt("Left", 0, 0)
+		Me.Option_ViravTextCentr = Opt("Centre", 0, 0)
+		Me.Option_ViravTextRight = Opt("Right", 0, 0)
+		Me.Frame_NomerList = Grp("Numbering", 4, 256, 282, 166)
+		Me.Label_StartNomer = Lbl("Start at", 8, 20)
+		Me.Text_StartNomer = Txt(80, 17, 50, "1")
+		Me.Label_IntervalNomer = Lbl("Step", 150, 20)
+		Me.Text_IntervalNomer = Txt(226, 17, 50, "1")
+		Me.Label_ListStart = Lbl("From page", 8, 44)
+		Me.Text_ListStart = Txt(80, 41, 50, "1")
+		Me.Label_ListEnd = Lbl("To page", 150, 44)
+		Me.Text_ListEnd = Txt(226, 41, 50, "")
+		Me.Check_ViborPage = Chk("Only", 8, 66)
+		Me.Text_ViborPage = Txt(80, 65, 120, "")
+		Me.Label1 = Lbl("e.g. 1,3,5-7", 204, 68)
+		Me.Label_PrefixText = Lbl("Prefix", 8, 92)
+		Me.Text_PrefixText = Txt(80, 89, 60, "")
+		Me.Label_SuffixText = Lbl("Suffix", 150, 92)
+		Me.Text_SuffixText = Txt(226, 89, 50, "")
+		Me.Check_VpisatNumberPage = Chk("Page number", 8, 114, True)
+		Me.Check_VsegoStranic = Chk("Total pages", 150, 114)
+		Me.Option_StartVkazdomFile = Opt("From start in each file", 8, 138, True)
+		Me.Option_StartSkvoznoi = Opt("Through all files", 150, 138)
+		'SSTab2: text
+		Me.Frame_SvoistvoText = Grp("Text", 4, 2, 282, 196)
+		Me.Label_Shrift = Lbl("Font", 8, 20)
+		Me.Combo_Shrift = New ComboBox With {.Location = New Point(80, 17), .Width = 196}
+		Me.Label_TextRazmer = Lbl("Size", 8, 46)
+		Me.Combo_TextRazmer = New ComboBox With {.Location = New Point(80, 43), .Width = 56}
+		Me.Combo_TextRazmer.Items.AddRange(New Object() {"6", "7", "8", "9", "10", "11", "12", "14", "16", "18", "20", "22", "24", "26", "28", "36", "48", "72"})
+		Me.Combo_TextRazmer.Text = "12"
+		Me.Label_TextPovorot = Lbl("Rotation", 150, 46)
+		Me.Combo_TextPovorot = New ComboBox With {.Location = New Point(220, 43), .Width = 56}
+		Me.Combo_TextPovorot.Items.AddRange(New Object() {"0", "45", "90", "180", "270"})
+		Me.Combo_TextPovorot.Text = "0"
+		Me.Label_TextStil = Lbl("Style", 8, 72)
+		Me.Check_TextJirnii = Chk("Bold", 80, 70)
+		Me.Check_TextKursiv = Chk("Italic", 150, 70)
+		Me.Label_TextCvet = Lbl("Colour", 8, 98)
+		Me.Picture_TextColor = New PictureBox With {.Location = New Point(80, 94), .Size = New Size(40, 22), .BackColor = Color.Black, .BorderStyle = BorderStyle.Fixed3D}
+		Me.Label_Prozrachnost = Lbl("Transparency", 8, 128)
+		Me.Slider_Prozrachnost = New TrackBar With {.Location = New Point(80, 122), .Size = New Size(150, 45), .Maximum = 100, .TickFrequency = 10}
+		Me.Label_ProzrachnostProcent = Lbl("%", 236, 128)
+		Me.Label23 = Lbl("0", 84, 170)
+		Me.Label24 = Lbl("100", 208, 170)
+		Me.Frame_TipCifra = Grp("Numerals", 4, 202, 282, 44)
+		Me.Option_TipTextArabic = Opt("1, 2, 3", 8, 18, True)
+		Me.Option_TipTextRim = Opt("I, II, III", 96, 18)
+		Me.Option_TipTextBukva = Opt("A, B, C", 190, 18)
+		Me.Frame2 = Grp("Font in the file", 4, 250, 282, 70)
+		Me.Check_TextVnedrit = Chk("Embed the font", 8, 18, True)
+		'Combo_CodirovkaText: index 4 Western (start-up default), 5 Cyrillic (start-up default in Russian)
+		Me.Check_CodirovkaText = Chk("Encoding", 8, 44)
+		Me.Check_CodirovkaText.Enabled = False
+		Me.Combo_CodirovkaText = New ComboBox With {.Location = New Point(100, 41), .Width = 176, .DropDownStyle = ComboBoxStyle.DropDownList, .Enabled = False}
+		Me.Combo_CodirovkaText.Items.AddRange(New Object() {"Standard", "Symbol", "Central European", "Greek", "Western", "Cyrillic", "Turkish", "Baltic"})
+		Me.Frame_Simetria = Grp("Mirror", 4, 324, 282, 50)
+		Me.Check_Simetria = Chk("Mirror the position on even pages", 8, 20)
+		Me.Picture3 = New PictureBox With {.Location = New Point(244, 14), .Size = New Size(30, 30)}
+		'SSTab3: background and frame (the rest of these controls is set up in InitializeComponentPart5)
+		Me.Frame_PodlojkaRamka = Grp("Background and frame", 4, 2, 282, 330)
+		Me.Check_Podlojka = Chk("Background", 8, 18)
+		Me.Label_PodlojkaCvet = Lbl("Colour", 150, 20)
+		Me.Picture_PodlojkaColor = New PictureBox With {.Location = New Point(200, 16), .Size = New Size(40, 22)}
+		Me.Check_PodlojkaPoText = Chk("Fit to the text", 8, 40)
+		Me.Check_OnlyPodlojka = Chk("Background only, no text", 8, 62)
+		Me.Check_PodlojkaUchetVisotaBukvi = Chk("Allow for the letter height", 8, 84)
+		Me.Check_Ramka = Chk("Frame", 8, 112)
+		Me.Label_RamkaCvet = Lbl("Colour", 150, 114)
+		Me.Picture_RamkaColor = New PictureBox With {.Location = New Point(200, 110), .Size = New Size(40, 22)}
+		Me.Label_RamkaTolshina = Lbl("Line width", 8, 140)
+		Me.Combo_RamkaTolshina = New ComboBox With {.Location = New Point(100, 137), .Width = 60, .DropDownStyle = ComboBoxStyle.DropDownList}
+		Me.Check_RamkaLevoe = Chk("Left", 8, 164)
+		Me.Check_RamkaPravoe = Chk("Right", 76, 164)
+		Me.Check_RamkaVerh = Chk("Top", 144, 164)
+		Me.Check_RamkaNiz = Chk("Bottom", 212, 164)
+		Me.Label_RamkaDlina = Lbl("Width", 8, 194)
+		Me.Text_RamkaDlina = Txt(80, 191, 50, "20")
+		Me.Label_RamkaVisota = Lbl("Height", 150, 194)
+		Me.Text_RamkaVisota = Txt(216, 191, 50, "10")
+		Me.Line_RamkaVerh = New Panel With {.Location = New Point(60, 230), .Size = New Size(160, 2)}
+		Me.Line_RamkaNiz = New Panel With {.Location = New Point(60, 288), .Size = New Size(160, 2)}
+		Me.Line_RamkaLevoe = New Panel With {.Location = New Point(60, 230), .Size = New Size(2, 60)}
+		Me.Line_RamkaPravoe = New Panel With {.Location = New Point(218, 230), .Size = New Size(2, 60)}
+		Me.Label_RamkaText = New Label With {.Text = "1", .Location = New Point(62, 232), .Size = New Size(156, 56), .TextAlign = ContentAlignment.MiddleCenter}
+		Me.Label_Podlojka = New Label With {.Location = New Point(60, 230), .Size = New Size(160, 60)}
+		'preview and buttons
+		Me.Picture_Kartinka = New Panel With {.Location = New Point(310, 26), .Size = New Size(220, 300)}
+		Me.Image_Kartinka = New PictureBox With {.Location = New Point(20, 20), .Size = New Size(180, 260)}
+		Me.Shape_KartinkaPole = New PictureBox With {.Location = New Point(40, 40), .Size = New Size(140, 220), .BorderStyle = BorderStyle.FixedSingle}
+		Me.Label_KartinkaNomer = New Label With {.Text = "1", .AutoSize = True}
+		Me.Button_Preview = New Button With {.Text = "Preview", .Location = New Point(310, 332), .Size = New Size(220, 26)}
+		Me.Button_Start = New Button With {.Text = "Save", .Location = New Point(310, 364), .Size = New Size(70, 26)}
+		Me.Button_StartSaveAs = New Button With {.Text = "Save as...", .Location = New Point(384, 364), .Size = New Size(76, 26)}
+		Me.Button_Stop = New Button With {.Text = "Stop", .Location = New Point(464, 364), .Size = New Size(66, 26)}
+		For Each C As Control In New Control() {SSTabNomer, SSTab1, GroupBox2, TableLayoutPanel1, GroupBox1, Frame1, Frame_Diapozon, Frame_Pozicia, Panel1, Frame_NomerList, SSTab2, Frame_SvoistvoText, Frame_Simetria, Frame2, Frame_TipCifra, SSTab3, Frame_PodlojkaRamka, Picture_Kartinka, Me}
+			C.SuspendLayout()
+		Next
+		For Each C As System.ComponentModel.ISupportInitialize In New Object() {Picture_TextColor, Slider_Prozrachnost, Picture3, Picture_RamkaColor, Picture_PodlojkaColor, Shape_KartinkaPole, Image_Kartinka}
+			C.BeginInit()
+		Next
+		Me.SSTabNomer.Controls.AddRange(New Control() {SSTab1, SSTab2, SSTab3})
+		Me.SSTab1.Controls.AddRange(New Control() {Frame1, Frame_Diapozon, Frame_Pozicia, GroupBox1, GroupBox2, Frame_NomerList})
+		Me.Frame1.Controls.AddRange(New Control() {Option_FileAll, Option_FileActiv})
+		Me.Frame_Diapozon.Controls.AddRange(New Control() {Option_AllPage, Option_NeChetniePage, Option_ChetniePage})
+		Me.Panel1.Controls.AddRange(New Control() {Option_UgolLevVerh, Option_UgolCentrVerh, Option_UgolPravVerh, Option_UgolLevCentr, Option_UgolPravCentr, Option_UgolLevNiz, Option_UgolCentrNiz, Option_UgolPravNiz})
+		Me.Frame_Pozicia.Controls.AddRange(New Control() {Panel1, Label_PoleLevoe, Text_PoleLevoe, Label_PolePravoe, Text_PolePravoe, Label_PoleVerh, Text_PoleVerh, Label_PoleNiz, Text_PoleNiz, Label_EdIzmerenia, Combo_EdIzmerenia})
+		Me.GroupBox1.Controls.AddRange(New Control() {Option_TextPositionUgol, Option_TextPositionCentr})
+		Me.TableLayoutPanel1.Controls.AddRange(New Control() {Option_ViravTextAuto, Option_ViravTextLeft, Option_ViravTextCentr, Option_ViravTextRight})
+		Me.GroupBox2.Controls.Add(TableLayoutPanel1)
+		Me.Frame_NomerList.Controls.AddRange(New Control() {Label_StartNomer, Text_StartNomer, Label_IntervalNomer, Text_IntervalNomer, Label_ListStart, Text_ListStart, Label_ListEnd, Text_ListEnd, Check_ViborPage, Text_ViborPage, Label1, Label_PrefixText, Text_PrefixText, Label_SuffixText, Text_SuffixText, Check_VpisatNumberPage, Check_VsegoStranic, Option_StartVkazdomFile, Option_StartSkvoznoi})
+		Me.SSTab2.Controls.AddRange(New Control() {Frame_SvoistvoText, Frame_TipCifra, Frame2, Frame_Simetria})
+		Me.Frame_SvoistvoText.Controls.AddRange(New Control() {Label_Shrift, Combo_Shrift, Label_TextRazmer, Combo_TextRazmer, Label_TextPovorot, Combo_TextPovorot, Label_TextStil, Check_TextJirnii, Check_TextKursiv, Label_TextCvet, Picture_TextColor, Label_Prozrachnost, Slider_Prozrachnost, Label_ProzrachnostProcent, Label23, Label24})
+		Me.Frame_TipCifra.Controls.AddRange(New Control() {Option_TipTextArabic, Option_TipTextRim, Option_TipTextBukva})
+		Me.Frame2.Controls.AddRange(New Control() {Check_TextVnedrit, Check_CodirovkaText, Combo_CodirovkaText})
+		Me.Frame_Simetria.Controls.AddRange(New Control() {Check_Simetria, Picture3})
+		Me.SSTab3.Controls.Add(Frame_PodlojkaRamka)
+		Me.Frame_PodlojkaRamka.Controls.AddRange(New Control() {Check_Podlojka, Label_PodlojkaCvet, Picture_PodlojkaColor, Check_PodlojkaPoText, Check_OnlyPodlojka, Check_PodlojkaUchetVisotaBukvi, Check_Ramka, Label_RamkaCvet, Picture_RamkaColor, Label_RamkaTolshina, Combo_RamkaTolshina, Check_RamkaLevoe, Check_RamkaPravoe, Check_RamkaVerh, Check_RamkaNiz, Label_RamkaDlina, Text_RamkaDlina, Label_RamkaVisota, Text_RamkaVisota, Line_RamkaVerh, Line_RamkaNiz, Line_RamkaLevoe, Line_RamkaPravoe, Label_RamkaText, Label_Podlojka})
+		Me.Controls.AddRange(New Control() {Button_Start, Button_StartSaveAs, Button_Stop})
+		Me.ClientSize = New Size(536, 460)
+		InitializeComponentPart5()
+	End Sub
+
+	Private Shared Function Grp(T As String, X As Integer, Y As Integer, W As Integer, H As Integer) As GroupBox
+		Return New GroupBox With {.Text = T, .Location = New Point(X, Y), .Size = New Size(W, H)}
+	End Function
+	Private Shared Function Opt(T As String, X As Integer, Y As Integer, Optional Checked As Boolean = False) As RadioButton
+		Return New RadioButton With {.Text = T, .Location = New Point(X, Y), .AutoSize = True, .Checked = Checked}
+	End Function
+	Private Shared Function Chk(T As String, X As Integer, Y As Integer, Optional Checked As Boolean = False) As CheckBox
+		Return New CheckBox With {.Text = T, .Location = New Point(X, Y), .AutoSize = True, .Checked = Checked}
+	End Function
+	Private Shared Function Lbl(T As String, X As Integer, Y As Integer) As Label
+		Return New Label With {.Text = T, .Location = New Point(X, Y), .AutoSize = True}
+	End Function
+	Private Shared Function Txt(X As Integer, Y As Integer, W As Integer, T As String) As TextBox
+		Return New TextBox With {.Location = New Point(X, Y), .Width = W, .Text = T}
+	End Function
+
 	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart5()
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FOknoParentNumber))
 		'NOTE: PROPERTY ARRAY, NOT CONTROL ARRAY

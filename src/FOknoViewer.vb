@@ -10,8 +10,8 @@ Friend Class FOknoViewer
         Dim aRazdelini As String = "FormSetting"
 
         If FOknoParentNastroika.Check_SaveKoordinatiOknoProsmotr.CheckState = CheckState.Checked Then
-            Me.Width = UniGetINI(aFileINI, aRazdelini, "ShirinaOknoProsmotr", "")
-            Me.Height = UniGetINI(aFileINI, aRazdelini, "VisotaOknoProsmotr", "")
+            Me.Width = UniGetINI(aFileINI, aRazdelini, "FOknoViewer_Width", "")
+            Me.Height = UniGetINI(aFileINI, aRazdelini, "FOknoViewer_Height", "")
         End If
     End Sub
 
@@ -57,7 +57,7 @@ Friend Class FOknoViewer
             e.Handled = True
         End If
     End Sub
-    Private Sub ControlViewerPDF_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ControlViewerPDF_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ControlViewerPDF.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         Select Case KeyAscii
             Case System.Windows.Forms.Keys.Escape

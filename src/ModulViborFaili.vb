@@ -23,7 +23,7 @@ Module ModulViborFaili
 		Dim PapkaVlozeniiIzmenenie As Boolean
 		PapkaVlozeniiIzmenenie = FOknoNumberPDF.Check_VlozeniiPapki.Checked
 
-		Call SubVpisatVseFailiVPapke(FOknoNumberPDF.Tablica, "*.*", PapkaVlozeniiIzmenenie)
+		Call SubVpisatVseFailiVPapke(FOknoNumberPDF.Tablica, "*.pdf", PapkaVlozeniiIzmenenie)
 
 		If FOknoNumberPDF.Tablica.Rows.Count = 0 Then Exit Sub
 

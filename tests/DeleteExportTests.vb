@@ -110,7 +110,7 @@ Public Class DeleteExportTests
         TestApp.Run(Sub()
                         Dim Bytes() As Byte = File.ReadAllBytes(Path.Combine(RunExport(1, TestApp.Forms.FOknoParentExport.Option_ExportEMF, ""), "b_1.emf"))
                         Assert.Equal(1, BitConverter.ToInt32(Bytes, 0))
-                        Assert.Equal(" EMF", Text.Encoding.ASCII.GetString(Bytes, 40, 4))
+                        Assert.Equal(" EMF", System.Text.Encoding.ASCII.GetString(Bytes, 40, 4))
                     End Sub)
     End Sub
 

@@ -11,7 +11,7 @@ Public Class AppCollection
 End Class
 
 ' Starts the program once through its own start-up on one UI thread and runs each test's code there.
-Public Module TestApp
+Friend Module TestApp
 
     Public Messages As New List(Of String)
     Public Answer As String = Nothing
@@ -51,7 +51,7 @@ Public Module TestApp
         Try
             Dim Config As String = NewDir()
             Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Config)
-            Dim Closer As New Timer With {.Interval = 100}
+            Dim Closer As New System.Windows.Forms.Timer With {.Interval = 100}
             AddHandler Closer.Tick, AddressOf CloseDialogs
             Closer.Start()
             Dim App As New Global.NumberPDF.My.MyApplication()
@@ -90,6 +90,8 @@ Public Module TestApp
             Else
                 If Buttons.Any(Function(b) b.DialogResult = DialogResult.Yes) Then Wanted = DialogResult.Yes
                 If Answer IsNot Nothing Then
+                    Dim Owner As FieldInfo = Dialog.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
+                    If Owner IsNot Nothing AndAlso TypeOf Owner.GetValue(Dialog) Is FolderBrowserDialog Then CType(Owner.GetValue(Dialog), FolderBrowserDialog).SelectedPath = Answer
                     For Each Box As Control In AllControls(Dialog).Where(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
                         Box.Text = Answer
                     Next
