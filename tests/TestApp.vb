@@ -18,6 +18,7 @@ Friend Module TestApp
     Private ReadOnly Jobs As New BlockingCollection(Of Action)
     Private UiThread As Thread
     Private StartError As Exception
+    Private Stuck As Boolean
 
     Public ReadOnly Property Forms As Global.NumberPDF.My.MyProject.MyForms
         Get
@@ -32,6 +33,7 @@ Friend Module TestApp
             UiThread.IsBackground = True
             UiThread.Start()
         End If
+        If Stuck Then Throw New TimeoutException("the UI thread is stuck in an earlier test")
         Dim Done As New ManualResetEventSlim()
         Dim Failure As Exception = Nothing
         Jobs.Add(Sub()
@@ -43,7 +45,10 @@ Friend Module TestApp
                      End Try
                      Done.Set()
                  End Sub)
-        If Not Done.Wait(TimeSpan.FromMinutes(4)) Then Throw New TimeoutException("UI job did not finish")
+        If Not Done.Wait(TimeSpan.FromSeconds(120)) Then
+            Stuck = True
+            Throw New TimeoutException("UI job did not finish")
+        End If
         If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
     End Sub
 
@@ -132,7 +137,7 @@ Friend Module TestApp
             Dim Fonts As New PdfDictionary(Document)
             Fonts.Elements("/F1") = Font.Reference
             Page.Resources.Elements("/Font") = Fonts
-            Page.Contents.CreateSingleContent().CreateStream(Text.Encoding.ASCII.GetBytes("BT /F1 24 Tf 100 400 Td (P" & i & ") Tj ET"))
+            Page.Contents.AppendContent().CreateStream(Text.Encoding.ASCII.GetBytes("BT /F1 24 Tf 100 400 Td (P" & i & ") Tj ET"))
         Next
         Document.Save(FileName)
         Return FileName

@@ -6,7 +6,13 @@ dotnet build tests/NumberPDF.Tests.vbproj -v q -nologo 2>&1 | grep -E "error|rro
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 filter=(); [ -n "$1" ] && filter=(-class "$1")
 export MONO_IOMAP=all
-out=$(timeout 3000 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/NumberPDF.Tests.dll -parallel none -noappdomain "${filter[@]}" 2>&1)
+log=$(mktemp)
+# Mono may not leave after the runner's summary (the program's windows live on a test thread): stop it then.
+timeout 3000 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" tests/bin/Debug/net48/NumberPDF.Tests.dll -parallel none -noappdomain "${filter[@]}" > "$log" 2>&1 &
+runner_pid=$!
+while kill -0 $runner_pid 2>/dev/null && ! grep -q "Total: [0-9]" "$log"; do sleep 1; done
+sleep 2; pkill -f "xunit.console.exe tests/bin/Debug/net48/NumberPDF.Tests.dll" 2>/dev/null; wait $runner_pid 2>/dev/null
+out=$(cat "$log"); rm -f "$log"
 echo "$out" | grep -vE "^\s*$" | tail -60
 total=$(echo "$out" | grep -oE "Total: [0-9]+" | tail -1 | grep -oE "[0-9]+")
 failed=$(echo "$out" | grep -oE "Failed: [0-9]+" | tail -1 | grep -oE "[0-9]+")
