@@ -457,7 +457,7 @@ Partial Class FOknoNumberPDF
         Me.Tablica.Columns(0).Width = 40
         Me.Tablica.Columns(1).Width = 150
         Me.Tablica.Columns(2).Width = 50
-        Me.Tablica.Columns(3).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+        Me.Tablica.Columns(3).Width = 400
         Me.Tablica.Columns(4).Visible = False
         Me.Button_FUpStroka = Polozhit(Of Button)("Top", 862, 62, 52, 26)
         Me.Button_UpStroka = Polozhit(Of Button)("Up", 862, 92, 52, 26)

@@ -60,7 +60,7 @@ Partial Class FOknoParentLayer
     Public WithEvents Frame_Page As System.Windows.Forms.GroupBox
     Public WithEvents Option_AllPage As System.Windows.Forms.RadioButton
     Public WithEvents Option_ViborPage As System.Windows.Forms.RadioButton
-    Friend WithEvents Text_ViborPage As System.Windows.Forms.TextBox
+    Public WithEvents Text_ViborPage As System.Windows.Forms.TextBox
     Public WithEvents Frame_Deystvie As System.Windows.Forms.GroupBox
     Public WithEvents Option_VidimostON As System.Windows.Forms.RadioButton
     Public WithEvents Option_VidimostOFF As System.Windows.Forms.RadioButton
@@ -70,9 +70,9 @@ Partial Class FOknoParentLayer
     Public WithEvents Option_LayerPereimenovat As System.Windows.Forms.RadioButton
     Public WithEvents Frame_Layer As System.Windows.Forms.GroupBox
     Public WithEvents Check_LayerALL As System.Windows.Forms.CheckBox
-    Friend WithEvents Text_LayerName As System.Windows.Forms.TextBox
-    Friend WithEvents Text_LayerOldName As System.Windows.Forms.TextBox
-    Friend WithEvents Text_LayerNewName As System.Windows.Forms.TextBox
+    Public WithEvents Text_LayerName As System.Windows.Forms.TextBox
+    Public WithEvents Text_LayerOldName As System.Windows.Forms.TextBox
+    Public WithEvents Text_LayerNewName As System.Windows.Forms.TextBox
     Public WithEvents Button_Start As System.Windows.Forms.Button
     Public WithEvents Button_StartSaveAs As System.Windows.Forms.Button
     Public WithEvents Button_Stop As System.Windows.Forms.Button

@@ -49,7 +49,7 @@ Partial Class FOknoParentScale
     Public WithEvents Frame_Page As System.Windows.Forms.GroupBox
     Public WithEvents Option_AllPage As System.Windows.Forms.RadioButton
     Public WithEvents Option_ViborPage As System.Windows.Forms.RadioButton
-    Friend WithEvents Text_ViborPage As System.Windows.Forms.TextBox
+    Public WithEvents Text_ViborPage As System.Windows.Forms.TextBox
     Public WithEvents Frame_Format As System.Windows.Forms.GroupBox
     Public WithEvents Combo_ScaleFormat As System.Windows.Forms.ComboBox
     Public WithEvents Check_ScaleCenter As System.Windows.Forms.CheckBox

@@ -49,10 +49,11 @@ Public Class LayerScaleTests
         Return Directory.GetFiles(Path.GetDirectoryName(Input), "*.pdf").Single(Function(f) f <> Input)
     End Function
 
-    Private Shared Sub Choose(ByVal Panel As Form, ByVal Pages As String)
-        CType(Panel.Controls.Find("Option_ViborPage", True)(0), RadioButton).Checked = (Pages <> "")
-        CType(Panel.Controls.Find("Option_AllPage", True)(0), RadioButton).Checked = (Pages = "")
-        Panel.Controls.Find("Text_ViborPage", True)(0).Text = Pages
+    Private Shared Sub Choose(ByVal Panel As Object, ByVal Pages As String)
+        Panel.SubStartForm()
+        Panel.Option_ViborPage.Checked = (Pages <> "")
+        Panel.Option_AllPage.Checked = (Pages = "")
+        Panel.Text_ViborPage.Text = Pages
         TestApp.Forms.FOknoNumberPDF.Option_SaveVozle.Checked = True
         TestApp.Messages.Clear()
     End Sub
@@ -70,7 +71,7 @@ Public Class LayerScaleTests
                         TestApp.AddFiles(Input)
                         With TestApp.Forms.FOknoParentLayer
                             Choose(TestApp.Forms.FOknoParentLayer, Pages)
-                            CType(.Controls.Find(Deystvie, True)(0), RadioButton).Checked = True
+                            CallByName(TestApp.Forms.FOknoParentLayer, Deystvie, CallType.Get).Checked = True
                             .Check_LayerALL.Checked = (LayerName = "*")
                             .Text_LayerName.Text = LayerName
                             .Text_LayerOldName.Text = "Layer2"
@@ -154,6 +155,7 @@ Public Class LayerScaleTests
         TestApp.Run(Sub()
                         TestApp.AddFiles()
                         TestApp.Messages.Clear()
+                        TestApp.Forms.FOknoParentScale.SubStartForm()
                         TestApp.Forms.FOknoParentScale.Button_Start.PerformClick()
                         Assert.Equal({TestApp.Forms.FOknoNumberPDF.MSG0013.Text}, TestApp.Messages)
                     End Sub)

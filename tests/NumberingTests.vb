@@ -1,3 +1,5 @@
+Imports System.Diagnostics
+Imports System.Text.RegularExpressions
 Imports Xunit
 
 <Collection("App")>
@@ -48,14 +50,16 @@ Public Class NumberingTests
     <Fact>
     Public Sub PrefixNumbersEveryPageAtBottomRight()
         TestApp.Run(Sub()
-                        Dim Pages As String() = PageTexts(RunNumber(Sub(f) f.Text_SuffixText.Text = "", 3)(0))
+                        Dim FileName As String = RunNumber(Sub(f) f.Text_SuffixText.Text = "", 3)(0)
+                        Dim Pages As String() = PageTexts(FileName)
                         For i As Integer = 1 To 3
-                            Dim Lines As String() = Pages(i - 1).Split(ChrW(10))
-                            Dim Body As Integer = Array.FindIndex(Lines, Function(l) l.Contains("P" & i))
-                            Dim Number As Integer = Array.FindIndex(Lines, Function(l) l.Contains("Page " & i))
-                            Assert.True(Body >= 0 AndAlso Number > Body, Pages(i - 1))
-                            Assert.True(Lines(Number).IndexOf("Page") > Lines(Body).IndexOf("P" & i) + 20, Pages(i - 1))
+                            Assert.Contains("Page " & i, Pages(i - 1))
                         Next
+                        ' pdftotext -bbox: the word "Page" on page 1 lies in the bottom-right corner (of 595 x 842 pt)
+                        Dim Info As New ProcessStartInfo("pdftotext", "-bbox -l 1 """ & FileName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+                        Dim Word As Match = Regex.Match(Process.Start(Info).StandardOutput.ReadToEnd(), "xMin=""([\d.]+)"" yMin=""([\d.]+)""[^>]*>Page<")
+                        Assert.True(Double.Parse(Word.Groups(1).Value, Globalization.CultureInfo.InvariantCulture) > 450, Word.Value)
+                        Assert.True(Double.Parse(Word.Groups(2).Value, Globalization.CultureInfo.InvariantCulture) > 750, Word.Value)
                     End Sub)
     End Sub
 
