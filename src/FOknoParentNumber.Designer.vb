@@ -66,7 +66,7 @@ Partial Class FOknoParentNumber
 		Me.Text_SuffixText = Txt(226, 89, 50, "")
 		Me.Check_VpisatNumberPage = Chk("Page number", 8, 114, True)
 		Me.Check_VsegoStranic = Chk("Total pages", 150, 114)
-		Me.Option_StartVkazdomFile = Opt("From start in each file", 8, 138, True)
+		Me.Option_StartVkazdomFile = Opt("Restart in each file", 8, 138, True)
 		Me.Option_StartSkvoznoi = Opt("Through all files", 150, 138)
 		'SSTab2: text
 		Me.Frame_SvoistvoText = Grp("Text", 4, 2, 282, 196)
@@ -172,7 +172,8 @@ Partial Class FOknoParentNumber
 		Return New GroupBox With {.Text = T, .Location = New Point(X, Y), .Size = New Size(W, H)}
 	End Function
 	Private Shared Function Opt(T As String, X As Integer, Y As Integer, Optional Checked As Boolean = False) As RadioButton
-		Return New RadioButton With {.Text = T, .Location = New Point(X, Y), .AutoSize = True, .Checked = Checked}
+		'explicit width: Mono's AutoSize keeps the default width, which hides the neighbour to the right
+		Return New RadioButton With {.Text = T, .Location = New Point(X, Y), .Size = New Size(TextRenderer.MeasureText(T, Control.DefaultFont).Width + 22, 20), .Checked = Checked}
 	End Function
 	Private Shared Function Chk(T As String, X As Integer, Y As Integer, Optional Checked As Boolean = False) As CheckBox
 		Return New CheckBox With {.Text = T, .Location = New Point(X, Y), .AutoSize = True, .Checked = Checked}
