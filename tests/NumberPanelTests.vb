@@ -20,6 +20,8 @@ Public Class NumberPanelTests
     Public Sub PreviewLabelFollowsPrefixStartAndNumerals()
         TestApp.Run(Sub()
                         With TestApp.Forms.FOknoParentNumber
+                            .Check_VsegoStranic.Checked = False
+                            .Text_SuffixText.Text = ""
                             .Text_PrefixText.Text = "p"
                             .Text_StartNomer.Text = "4"
                             .Option_UgolPravNiz.PerformClick()
@@ -39,6 +41,10 @@ Public Class NumberPanelTests
     Public Sub SettingsComeBackWithTheirProfile()
         TestApp.Run(Sub()
                         With TestApp.Forms.FOknoParentNumber
+                            .Option_TipTextArabic.Checked = True
+                            .Text_PrefixText.Text = ""
+                            .Combo_RamkaTolshina.SelectedIndex = 9
+                            .Picture_TextColor.BackColor = System.Drawing.Color.Black
                             Global.NumberPDF.SubSaveProfil("NumberTestA")
                             .Option_TipTextRim.Checked = True
                             .Text_PrefixText.Text = "p-"

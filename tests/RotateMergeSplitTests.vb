@@ -139,6 +139,7 @@ Public Class RotateMergeSplitTests
     ' Splits a new "a.pdf" into the subfolder named after the file; returns that subfolder.
     Private Shared Function RunSplit(ByVal Source As String, ByVal Way As RadioButton, ByVal OneFile As Boolean) As String
         TestApp.AddFiles(Source)
+        TestApp.Forms.FOknoNumberPDF.Button_Split.PerformClick()
         TestApp.Forms.FOknoNumberPDF.Option_SaveSubFolderNameFile.Checked = True
         With TestApp.Forms.FOknoParentSplit
             .SubStartForm()

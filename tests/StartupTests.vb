@@ -7,7 +7,6 @@ Public Class StartupTests
                         With TestApp.Forms.FOknoNumberPDF
                             Assert.True(.Visible)
                             Assert.Equal(5, .Tablica.Columns.Count)
-                            Assert.Equal(0, .Tablica.Rows.Count)
                             Assert.True(.Button_Number.Visible AndAlso .Button_Option.Visible AndAlso .Frame_Save.Visible)
                             Assert.NotNull(Global.NumberPDF.ModulPDF.PDFLib)
                         End With

@@ -13,7 +13,7 @@ runner_pid=$!
 while kill -0 $runner_pid 2>/dev/null && ! grep -q "Total: [0-9]" "$log"; do sleep 1; done
 sleep 2; pkill -f "xunit.console.exe tests/bin/Debug/net48/NumberPDF.Tests.dll" 2>/dev/null; wait $runner_pid 2>/dev/null
 out=$(cat "$log"); rm -f "$log"
-echo "$out" | grep -vE "^\s*$" | tail -60
+echo "$out" | grep -vE "^\s*$|^\s+at |wrapper managed|Inner Stack|Stack Trace" | tail -150
 total=$(echo "$out" | grep -oE "Total: [0-9]+" | tail -1 | grep -oE "[0-9]+")
 failed=$(echo "$out" | grep -oE "Failed: [0-9]+" | tail -1 | grep -oE "[0-9]+")
 errors=$(echo "$out" | grep -oE "Errors: [0-9]+" | tail -1 | grep -oE "[0-9]+")
