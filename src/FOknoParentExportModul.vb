@@ -49,22 +49,7 @@ Module FOknoParentExportModul
             End If
         End With
 
-        FOknoNumberPDF.ProgressBar.Value = 0
-        FOknoNumberPDF.ProgressBar.Visible = False
-        If ProverkaSaveExport = True Then
-            If FOknoParentNastroika.Check_ShowMsgOpenFolder.Checked = True Then
-                If MsgBox(FOknoNumberPDF.MSG0026.Text, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, NamePrograma) = MsgBoxResult.Yes Then
-                    UnicodeOpenFileFolder(NameSaveNewFile)
-                End If
-            ElseIf FOknoParentNastroika.Check_ShowMsgJob.Checked = True Then
-                MsgBox(FOknoNumberPDF.MSG0025.Text, MsgBoxStyle.Information, NamePrograma)
-            End If
-            If FOknoNumberPDF.Check_OpenFolderPosle.Checked = True Then
-                If FOknoParentNastroika.Check_ShowMsgOpenFolder.Checked = False Then
-                    UnicodeOpenFileFolder(NameSaveNewFile)
-                End If
-            End If
-        End If
+        SubKonecJob(ProverkaSaveExport, NameSaveNewFile, FOknoNumberPDF.MSG0030.Text, FOknoNumberPDF.MSG0029.Text)
 
     End Sub
 

@@ -59,20 +59,7 @@ Module FOknoParentLayerModul
                 Call SubJobFile(.Item(StolbecName, tstr).Value, .Item(StolbecFullPut, tstr).Value, JobSaveAs, Job)
             Next
         End With
-        FOknoNumberPDF.ProgressBar.Value = 0
-        FOknoNumberPDF.ProgressBar.Visible = False
-        If ProverkaSaveAsJob = True Then
-            If FOknoParentNastroika.Check_ShowMsgOpenFolder.Checked = True Then
-                If MsgBox(FOknoNumberPDF.MSG0026.Text, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, NamePrograma) = MsgBoxResult.Yes Then
-                    UnicodeOpenFileFolder(NameSaveNewFile)
-                End If
-            ElseIf FOknoParentNastroika.Check_ShowMsgJob.Checked = True Then
-                MsgBox(FOknoNumberPDF.MSG0025.Text, MsgBoxStyle.Information, NamePrograma)
-            End If
-            If FOknoNumberPDF.Check_OpenFolderPosle.Checked = True And FOknoParentNastroika.Check_ShowMsgOpenFolder.Checked = False Then
-                UnicodeOpenFileFolder(NameSaveNewFile)
-            End If
-        End If
+        SubKonecJob(ProverkaSaveAsJob, NameSaveNewFile, FOknoNumberPDF.MSG0026.Text, FOknoNumberPDF.MSG0025.Text)
     End Sub
 
     Private Sub SubJobFile(ByVal PDFNameFile As String, ByVal PDFPolniiPutFail As String, ByVal JobSaveAs As Boolean, ByVal Job As Action)

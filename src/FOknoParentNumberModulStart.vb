@@ -28,21 +28,8 @@ Module FOknoParentNumberModulStart
                 Call SubNumberFile(.Item(StolbecName, .CurrentCell.RowIndex).Value, .Item(StolbecFullPut, .CurrentCell.RowIndex).Value, NumberSaveAs, Zera2)
             End If
         End With
-        FOknoNumberPDF.ProgressBar.Value = 0
-        FOknoNumberPDF.ProgressBar.Visible = False
+        SubKonecJob(ProverkaSaveAsNumber, NameSaveNewFile, FOknoNumberPDF.MSG0019.Text, FOknoNumberPDF.MSG0018.Text)
         If ProverkaSaveAsNumber = True Then
-            If FOknoParentNastroika.Check_ShowMsgOpenFolder.Checked = True Then
-                If MsgBox(FOknoNumberPDF.MSG0026.Text, MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal, NamePrograma) = MsgBoxResult.Yes Then
-                    UnicodeOpenFileFolder(NameSaveNewFile)
-                End If
-            ElseIf FOknoParentNastroika.Check_ShowMsgJob.Checked = True Then
-                MsgBox(FOknoNumberPDF.MSG0025.Text, MsgBoxStyle.Information, NamePrograma)
-            End If
-            If FOknoNumberPDF.Check_OpenFolderPosle.Checked = True Then
-                If FOknoParentNastroika.Check_ShowMsgOpenFolder.Checked = False Then
-                    UnicodeOpenFileFolder(NameSaveNewFile)
-                End If
-            End If
             If FOknoParentNastroika.Check_NumberOknoProsmotr.Checked = True Then
                 Call SubOtkritProsmotr(NameSaveNewFile, System.IO.Path.GetFileName(NameSaveNewFile))
             End If
