@@ -83,21 +83,8 @@ Module FOknoParentLayerModul
 
     Private Sub SubSaveJobPDF(ByVal PDFNameFile As String, ByVal PDFPolniiPutFail As String, ByVal JobSaveAs As Boolean)
         On Error Resume Next
-        Dim PutSaveKak As String = System.IO.Path.GetDirectoryName(PDFPolniiPutFail)
-        If JobSaveAs = True Then
-            Dim FileWer As New SaveFileDialog With {.FileName = PDFNameFile, .InitialDirectory = PutSaveKak, .Filter = FilterSaveAsPDF}
-            ProverkaSaveAsJob = (FileWer.ShowDialog = Windows.Forms.DialogResult.OK)
-            If ProverkaSaveAsJob = False Then Exit Sub
-            PutSaveKak = FileWer.FileName
-        ElseIf ParamSaveAs.SaveKuda = 4 Then
-            PutSaveKak = PDFPolniiPutFail
-        Else
-            If ParamSaveAs.SaveKuda = 2 Then PutSaveKak = ParamSaveAs.FolderSaveKuda
-            If ParamSaveAs.SaveKuda = 3 Then PutSaveKak = PutSaveKak & Zera1 & ParamSaveAs.SubFolderSaveKuda
-            If UnicodeNaitiPapku(PutSaveKak) = False Then Call UnicodeSozdatFolder(PutSaveKak)
-            PutSaveKak = PutSaveKak & Zera1 & System.IO.Path.GetFileNameWithoutExtension(PDFNameFile) & FilePDF1
-            PutSaveKak = ProverkaEstFileToNomer(PutSaveKak & FilePDF, PutSaveKak)
-        End If
+        Dim PutSaveKak As String = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), JobSaveAs)
+        If PutSaveKak = Zera2 Then Exit Sub
         PDFLib.SaveToFile(PutSaveKak)
         NameSaveNewFile = PutSaveKak
         ProverkaSaveAsJob = True

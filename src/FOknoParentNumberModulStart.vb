@@ -120,13 +120,7 @@ Module FOknoParentNumberModulStart
         FOknoNumberPDF.ProgressBar.Visible = False
         Call AddProgressText(FOknoNumberPDF.MSG0011.Text)
         Dim PutSave As String = PutPreview
-        If PutSave = Zera2 Then
-            If NumberSaveAs = True Then
-                PutSave = FunctionSaveAsPut(PDFNameFile, PDFPolniiPutFail)
-            Else
-                PutSave = FunctionSavePut(PDFNameFile, PDFPolniiPutFail)
-            End If
-        End If
+        If PutSave = Zera2 Then PutSave = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), NumberSaveAs)
         If PutSave <> Zera2 Then
             PDFLib.SaveToFile(PutSave)
         End If
@@ -286,44 +280,6 @@ Module FOknoParentNumberModulStart
                 Return CDbl_Text(Text) * 72
         End Select
         Return CDbl_Text(Text)
-    End Function
-
-    Private Function FunctionSavePut(ByVal PDFNameFile As String, ByVal PDFPolniiPutFail As String) As String
-
-        On Error Resume Next
-
-        Dim PutSaveKak As String = System.IO.Path.GetDirectoryName(PDFPolniiPutFail)
-        Select Case ParamSaveAs.SaveKuda
-            Case 2
-                PutSaveKak = ParamSaveAs.FolderSaveKuda
-            Case 3
-                PutSaveKak = PutSaveKak & Zera1 & ParamSaveAs.SubFolderSaveKuda
-            Case 4
-                Return PDFPolniiPutFail
-        End Select
-        If UnicodeNaitiPapku(PutSaveKak) = False Then
-            Call UnicodeSozdatFolder(PutSaveKak)
-        End If
-        Dim FullSaveKakName As String = PutSaveKak & Zera1 & System.IO.Path.GetFileNameWithoutExtension(PDFNameFile) & FilePDF1
-        Return ProverkaEstFileToNomer(FullSaveKakName & FilePDF, FullSaveKakName)
-
-    End Function
-
-    Private Function FunctionSaveAsPut(ByVal PDFNameFile As String, ByVal PDFPolniiPutFail As String) As String
-
-        On Error Resume Next
-
-        Dim FileWer As New SaveFileDialog
-        With FileWer
-            .FileName = PDFNameFile
-            .InitialDirectory = System.IO.Path.GetDirectoryName(PDFPolniiPutFail)
-            .Filter = FilterSaveAsPDF
-            If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                Return .FileName
-            End If
-        End With
-        Return Zera2
-
     End Function
 
 End Module
