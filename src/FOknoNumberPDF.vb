@@ -51,6 +51,7 @@ Public Class FOknoNumberPDF
             .Option_SaveZamenitFile.Enabled = True
             .Option_SaveSubFolderNameFile.Enabled = False
             .PictureParent.Height = FOknoParentLayer.Height ' изменяю высоту панели
+            SubSkritPaneli(FOknoParentLayer)
             FOknoParentLayer.SubStartForm() 'запускаю вывод дочерней формы на нужный Panel
         End With
     End Sub
@@ -61,6 +62,7 @@ Public Class FOknoNumberPDF
             .Option_SaveZamenitFile.Enabled = True
             .Option_SaveSubFolderNameFile.Enabled = False
             .PictureParent.Height = FOknoParentScale.Height ' изменяю высоту панели
+            SubSkritPaneli(FOknoParentScale)
             FOknoParentScale.SubStartForm() 'запускаю вывод дочерней формы на нужный Panel
         End With
     End Sub
@@ -71,6 +73,7 @@ Public Class FOknoNumberPDF
             .Option_SaveZamenitFile.Enabled = True
             .Option_SaveSubFolderNameFile.Enabled = False
             .PictureParent.Height = FOknoParentNastroika.Height ' изменяю высоту панели
+            SubSkritPaneli(FOknoParentNastroika)
             FOknoParentNastroika.SubStartForm() 'запускаю вывод дочерней формы на нужный Panel
         End With
     End Sub
@@ -124,7 +127,15 @@ Public Class FOknoNumberPDF
         Me.Option_SaveZamenitFile.Enabled = Not (sender Is Button_Merge Or sender Is Button_Split Or sender Is Button_Export)
         Me.Option_SaveSubFolderNameFile.Enabled = (sender Is Button_Split Or sender Is Button_Export)
         Me.PictureParent.Height = Okno.Height ' изменяю высоту панели
+        SubSkritPaneli(Okno)
         Okno.SubStartForm() 'запускаю вывод дочерней формы на нужный Panel
+    End Sub
+
+    ' Vperedi tol'ko panel' nazhatoi knopki: ostal'nie paneli skrivaiu
+    Private Sub SubSkritPaneli(ByVal Okno As Object)
+        For Each Panel As Form In {FOknoParentNumber, FOknoParentRotate, FOknoParentMerge, FOknoParentSplit, FOknoParentDelete, FOknoParentExport, FOknoParentLayer, FOknoParentScale, FOknoParentNastroika}
+            If Panel IsNot Okno Then Panel.Hide()
+        Next
     End Sub
 
 #End Region
@@ -169,6 +180,12 @@ Public Class FOknoNumberPDF
         If PutFile <> ThumboPDF.FileName Then SubShowThumbo()
     End Sub
 
+    ' Otkrit' aktivnii fail v okne prosmotra s pervoi stranici
+    Private Sub ThumboPDF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThumboPDF.Click
+        On Error Resume Next
+        FOknoViewer.SubStart("1", True)
+    End Sub
+
 #End Region
 
 #Region "Profili, vihod, o programme"
@@ -188,11 +205,14 @@ Public Class FOknoNumberPDF
     Private Sub MnuProfilCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuProfilCombo.SelectedIndexChanged
         On Error Resume Next
         If MnuProfilCombo.SelectedIndex < 0 Then Exit Sub
-        If MoznoIzmenitProfil Then
-            SubSaveProfil(ImiaProfil)
-            SubGetProfil(CStr(MnuProfilCombo.SelectedItem), True)
-        End If
+        If MoznoIzmenitProfil Then SubGetProfil(CStr(MnuProfilCombo.SelectedItem), True)
         ImiaProfil = CStr(MnuProfilCombo.SelectedItem)
+    End Sub
+
+    ' Klik po spisku profilei pered viborom drugogo: nastroiki okon sohraniaiutsia v tekushii profil'
+    Private Sub MnuProfilCombo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuProfilCombo.Click
+        On Error Resume Next
+        SubSaveProfil(ImiaProfil)
     End Sub
 
     Private Sub MnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuExit.Click

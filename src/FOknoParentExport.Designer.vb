@@ -25,14 +25,14 @@ Partial Class FOknoParentExport
         Me.Option_ViborPage = New RadioButton With {.Text = "Pages:", .Location = New Point(10, 42), .AutoSize = True}
         Me.Text_ViborPage = New TextBox With {.Location = New Point(90, 40), .Size = New Size(178, 20)}
         Me.Frame_Format = New GroupBox With {.Text = "Format", .Location = New Point(6, 128), .Size = New Size(278, 70)}
-        Me.Option_ExportBMP = New RadioButton With {.Text = "BMP", .Location = New Point(10, 18), .AutoSize = True}
-        Me.Option_ExportJPEG = New RadioButton With {.Text = "JPEG", .Location = New Point(76, 18), .AutoSize = True}
-        Me.Option_ExportWMF = New RadioButton With {.Text = "WMF", .Location = New Point(142, 18), .AutoSize = True}
-        Me.Option_ExportEMF = New RadioButton With {.Text = "EMF", .Location = New Point(208, 18), .AutoSize = True}
-        Me.Option_ExportEPS = New RadioButton With {.Text = "EPS", .Location = New Point(10, 42), .AutoSize = True}
-        Me.Option_ExportPNG = New RadioButton With {.Text = "PNG", .Location = New Point(76, 42), .AutoSize = True, .Checked = True}
-        Me.Option_ExportGIF = New RadioButton With {.Text = "GIF", .Location = New Point(142, 42), .AutoSize = True}
-        Me.Option_ExportTIFF = New RadioButton With {.Text = "TIFF", .Location = New Point(208, 42), .AutoSize = True}
+        Me.Option_ExportBMP = New RadioButton With {.Text = "BMP", .Location = New Point(10, 18), .Size = New Size(62, 20)}
+        Me.Option_ExportJPEG = New RadioButton With {.Text = "JPEG", .Location = New Point(76, 18), .Size = New Size(62, 20)}
+        Me.Option_ExportWMF = New RadioButton With {.Text = "WMF", .Location = New Point(142, 18), .Size = New Size(62, 20)}
+        Me.Option_ExportEMF = New RadioButton With {.Text = "EMF", .Location = New Point(208, 18), .Size = New Size(62, 20)}
+        Me.Option_ExportEPS = New RadioButton With {.Text = "EPS", .Location = New Point(10, 42), .Size = New Size(62, 20)}
+        Me.Option_ExportPNG = New RadioButton With {.Text = "PNG", .Location = New Point(76, 42), .Size = New Size(62, 20), .Checked = True}
+        Me.Option_ExportGIF = New RadioButton With {.Text = "GIF", .Location = New Point(142, 42), .Size = New Size(62, 20)}
+        Me.Option_ExportTIFF = New RadioButton With {.Text = "TIFF", .Location = New Point(208, 42), .Size = New Size(62, 20)}
         ' Resolution in dpi = Slider_KachestvoExport.Value * 50 (1..12 -> 50..600 dpi).
         Me.Frame_Kachestvo = New GroupBox With {.Text = "Resolution", .Location = New Point(6, 202), .Size = New Size(278, 66)}
         Me.Slider_KachestvoExport = New TrackBar With {.Minimum = 1, .Maximum = 12, .Value = 3, .Location = New Point(6, 16), .Size = New Size(266, 30)}

@@ -43,10 +43,6 @@ Module FOknoParentNastroikaModulINI
             UniWriteINI(FileINI, NameSekцii, "FOknoNumberPDF_Width", CStr(.Width))
             UniWriteINI(FileINI, NameSekцii, "FOknoNumberPDF_Height", CStr(.Height))
         End With
-        With FOknoViewer
-            UniWriteINI(FileINI, NameSekцii, "FOknoViewer_Width", CStr(.Width))
-            UniWriteINI(FileINI, NameSekцii, "FOknoViewer_Height", CStr(.Height))
-        End With
 
     End Sub
     Sub SubPoluchitNastroikiOknoParentNastroika()

@@ -26,6 +26,7 @@ Module FOknoParentScaleModul
                 FOknoNumberPDF.ProgressBar.Value = idx
                 If .Option_ViborPage.Checked = True AndAlso FunctionGetTolkoStranici(idx) = False Then Continue For
                 PDFLib.SelectPage(idx)
+                PDFLib.NormalizePage(0) ' razmeri stranici - kak ee vidno, s uchetom povorota
                 w = PDFLib.PageWidth : h = PDFLib.PageHeight
                 k = Math.Min(WF / w, HF / h)
                 PDFLib.SetPageDimensions(WF, HF)

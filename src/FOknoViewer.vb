@@ -21,6 +21,10 @@ Friend Class FOknoViewer
 
         On Error Resume Next
 
+        ' Razmer okna pishetsia pri zakritii: posle zakritia okna ego uzhe ne prochitat'
+        UniWriteINI(PutPapkaSaveOpenINI & kdmINI.FileINI, kdmINI.NameSekciiNastroiki, "FOknoViewer_Width", CStr(Me.Width))
+        UniWriteINI(PutPapkaSaveOpenINI & kdmINI.FileINI, kdmINI.NameSekciiNastroiki, "FOknoViewer_Height", CStr(Me.Height))
+
         With FOknoNumberPDF
             .ProgressBar.Visible = False
             .Enabled = True

@@ -9,6 +9,7 @@ Public Class ThumboPDF
         BorderStyle = BorderStyle.FixedSingle
         BackColor = SystemColors.AppWorkspace
         Controls.Add(Picture)
+        AddHandler Picture.Click, Sub(sender, e) OnClick(e) ' klik po kartinke - klik po miniatiure
     End Sub
 
     Public Sub SubShow(ByVal PutFile As String)

@@ -166,7 +166,7 @@ Namespace PdfLibrary
                              ErrCode = 3
                              For Each Part As String In RangeList.Split(","c)
                                  Dim AB As String() = Part.Split("-"c)
-                                 For N As Integer = CInt(AB(0)) To CInt(AB(AB.Length - 1))
+                                 For N As Integer = CInt(AB(0)) To Math.Min(CInt(AB(AB.Length - 1)), S.PageCount)
                                      O.AddPage(S.Pages(N - 1))
                                  Next
                              Next

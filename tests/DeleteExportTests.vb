@@ -44,6 +44,15 @@ Public Class DeleteExportTests
     End Sub
 
     <Fact>
+    Public Sub KeepFastSkipsListedPagesPastTheEnd()
+        TestApp.Run(Sub()
+                        Dim Result As String = RunDelete(4, "1,5", True, True)
+                        Assert.Equal(1, TestApp.PageCount(Result))
+                        Assert.Contains("P1", TestApp.PdfText(Result))
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeleteThroughDirectAccess()
         TestApp.Run(Sub() AssertP1P3(RunDelete(3, "2", False, False, True)))
     End Sub

@@ -122,6 +122,26 @@ Public Class LayerScaleTests
     End Sub
 
     <Fact>
+    Public Sub ScaleGivesRotatedPageTheFormatAsSeen()
+        Dim Input As String = TestApp.MakePdf(Path.Combine(TestApp.NewDir(), "turned.pdf"), 1, 842, 595)
+        Using Document As PdfDocument = PdfReader.Open(New MemoryStream(File.ReadAllBytes(Input)), PdfDocumentOpenMode.Modify)
+            Document.Pages(0).Rotate = 90
+            Document.Save(Input)
+        End Using
+        TestApp.Run(Sub()
+                        TestApp.AddFiles(Input)
+                        Choose(TestApp.Forms.FOknoParentScale, "")
+                        TestApp.Forms.FOknoParentScale.Combo_ScaleFormat.Text = "A4"
+                        TestApp.Forms.FOknoParentScale.Button_Start.PerformClick()
+                    End Sub)
+        Using Document As PdfDocument = PdfReader.Open(Output(Input), PdfDocumentOpenMode.Import)
+            Dim Page As PdfPage = Document.Pages(0), Turned As Boolean = Page.Rotate Mod 180 <> 0
+            Assert.InRange(If(Turned, Page.MediaBox.Height, Page.MediaBox.Width), 594.0, 596.0)
+            Assert.InRange(If(Turned, Page.MediaBox.Width, Page.MediaBox.Height), 841.0, 843.0)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PanelSettingsComeBackFromProfile()
         TestApp.Run(Sub()
                         With TestApp.Forms.FOknoParentLayer

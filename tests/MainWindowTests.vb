@@ -89,6 +89,12 @@ Public Class MainWindowTests
                             Assert.True(TestApp.Forms.FOknoParentRotate.Visible)
                             Assert.True(.Option_SaveZamenitFile.Enabled)
                             Assert.False(.Option_SaveSubFolderNameFile.Enabled)
+                            Assert.False(TestApp.Forms.FOknoParentSplit.Visible)
+                            .Button_Option.PerformClick()
+                            .Button_Number.PerformClick()
+                            Assert.True(TestApp.Forms.FOknoParentNumber.Visible)
+                            Assert.False(TestApp.Forms.FOknoParentNastroika.Visible)
+                            .Button_Rotate.PerformClick()
                             .Button_DeleteAll.PerformClick()
                             TestApp.Messages.Clear()
                             TestApp.Forms.FOknoParentRotate.Button_Start.PerformClick()
@@ -111,10 +117,12 @@ Public Class MainWindowTests
                             .MnuProfilAdd.PerformClick()
                             TestApp.Answer = Nothing
                             .Text_SubFolderSaveKuda.Text = "SubC"
+                            .MnuProfilCombo.PerformClick()
                             .MnuProfilCombo.SelectedItem = "ProfA"
                             Assert.Equal(Old, .Text_SubFolderSaveKuda.Text)
                             .MnuProfilCombo.SelectedItem = "ProfC"
                             Assert.Equal("SubC", .Text_SubFolderSaveKuda.Text)
+                            .MnuProfilCombo.PerformClick()
                             .MnuProfilCombo.SelectedItem = "ProfB"
                             Assert.Equal("SubB", .Text_SubFolderSaveKuda.Text)
                             .MnuProfilDelete.PerformClick()
