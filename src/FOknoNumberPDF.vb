@@ -205,11 +205,14 @@ Public Class FOknoNumberPDF
     Private Sub MnuProfilCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuProfilCombo.SelectedIndexChanged
         On Error Resume Next
         If MnuProfilCombo.SelectedIndex < 0 Then Exit Sub
-        If MoznoIzmenitProfil Then SubGetProfil(CStr(MnuProfilCombo.SelectedItem), True)
+        If MoznoIzmenitProfil Then
+            SubSaveProfil(ImiaProfil)
+            SubGetProfil(CStr(MnuProfilCombo.SelectedItem), True)
+        End If
         ImiaProfil = CStr(MnuProfilCombo.SelectedItem)
     End Sub
 
-    ' Klik po spisku profilei pered viborom drugogo: nastroiki okon sohraniaiutsia v tekushii profil'
+    ' Klik po spisku profilei: nastroiki okon sohraniaiutsia v tekushii profil'
     Private Sub MnuProfilCombo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuProfilCombo.Click
         On Error Resume Next
         SubSaveProfil(ImiaProfil)

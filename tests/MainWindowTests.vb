@@ -117,14 +117,15 @@ Public Class MainWindowTests
                             .MnuProfilAdd.PerformClick()
                             TestApp.Answer = Nothing
                             .Text_SubFolderSaveKuda.Text = "SubC"
-                            .MnuProfilCombo.PerformClick()
                             .MnuProfilCombo.SelectedItem = "ProfA"
                             Assert.Equal(Old, .Text_SubFolderSaveKuda.Text)
                             .MnuProfilCombo.SelectedItem = "ProfC"
                             Assert.Equal("SubC", .Text_SubFolderSaveKuda.Text)
-                            .MnuProfilCombo.PerformClick()
                             .MnuProfilCombo.SelectedItem = "ProfB"
                             Assert.Equal("SubB", .Text_SubFolderSaveKuda.Text)
+                            .Text_SubFolderSaveKuda.Text = "SubB2"
+                            .MnuProfilCombo.PerformClick()
+                            Assert.Equal("SubB2", Global.NumberPDF.kdmINI.UniGetINI(Global.NumberPDF.ModulAPI.PutPapkaProfil & "FOknoNumberPDF.ini", "FOknoNumberPDF", "Text_SubFolderSaveKuda", ""))
                             .MnuProfilDelete.PerformClick()
                             Dim Items As String() = .MnuProfilCombo.Items.Cast(Of Object)().Select(Function(i) CStr(i)).ToArray()
                             Assert.Contains("ProfA", Items)
