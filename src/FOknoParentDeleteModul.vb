@@ -126,6 +126,7 @@ Module FOknoParentDeleteModul
         FOknoNumberPDF.ProgressBar.Visible = True
 
         If PrervatProverka() = True Then
+            PDFLib.RemoveDocument(readFile)
             Exit Sub
         End If
 
@@ -212,7 +213,7 @@ Module FOknoParentDeleteModul
         If ParamSaveAs.SaveKuda = 4 Then
             PutSaveKak = PDFPolniiPutFail
         End If
-        Call PDFLib.SaveToFile(PutSaveKak)
+        If PDFLib.SaveToFile(PutSaveKak) = 0 Then Exit Sub
         NameSaveNewFile = PutSaveKak
         ProverkaSaveAsDelete = True
 
@@ -230,11 +231,9 @@ Module FOknoParentDeleteModul
             .Filter = FilterSaveAsPDF
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 SaveFileName = .FileName
-                PDFLib.SaveToFile(SaveFileName)
+                If PDFLib.SaveToFile(SaveFileName) = 0 Then Exit Sub
                 ProverkaSaveAsDelete = True
                 NameSaveNewFile = SaveFileName
-            Else
-                ProverkaSaveAsDelete = False
             End If
         End With
 
@@ -258,6 +257,7 @@ Module FOknoParentDeleteModul
         FOknoNumberPDF.ProgressBar.Visible = True
 
         If PrervatProverka() = True Then
+            PDFLib.DACloseFile(DAReadFile)
             Exit Sub
         End If
 
@@ -344,7 +344,7 @@ Module FOknoParentDeleteModul
         If ParamSaveAs.SaveKuda = 4 Then
             PutSaveKak = PDFPolniiPutFail
         End If
-        PDFLib.DASaveAsFile(PDFLoadFromFile, PutSaveKak)
+        If PDFLib.DASaveAsFile(PDFLoadFromFile, PutSaveKak) = 0 Then Exit Sub
         NameSaveNewFile = PutSaveKak
         ProverkaSaveAsDelete = True
 
@@ -362,11 +362,9 @@ Module FOknoParentDeleteModul
             .Filter = FilterSaveAsPDF
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 SaveFileName = .FileName
-                PDFLib.DASaveAsFile(PDFLoadFromFile, SaveFileName)
+                If PDFLib.DASaveAsFile(PDFLoadFromFile, SaveFileName) = 0 Then Exit Sub
                 ProverkaSaveAsDelete = True
                 NameSaveNewFile = SaveFileName
-            Else
-                ProverkaSaveAsDelete = False
             End If
         End With
 
@@ -401,7 +399,7 @@ Module FOknoParentDeleteModul
         If ParamSaveAs.SaveKuda = 4 Then
             PutSaveKak = PDFPolniiPutFail
         End If
-        PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Zera2, PutSaveKak, OstavitStranica, 0)
+        If PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Zera2, PutSaveKak, OstavitStranica, 0) = 0 Then Exit Sub
         NameSaveNewFile = PutSaveKak
         ProverkaSaveAsDelete = True
 
@@ -419,10 +417,8 @@ Module FOknoParentDeleteModul
             .Filter = FilterSaveAsPDF
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 SaveFileName = .FileName
-                PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Zera2, SaveFileName, OstavitStranica, 0)
+                If PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Zera2, SaveFileName, OstavitStranica, 0) = 0 Then Exit Sub
                 ProverkaSaveAsDelete = True
-            Else
-                ProverkaSaveAsDelete = False
             End If
         End With
         NameSaveNewFile = SaveFileName

@@ -85,7 +85,7 @@ Module FOknoParentLayerModul
         On Error Resume Next
         Dim PutSaveKak As String = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), JobSaveAs)
         If PutSaveKak = Zera2 Then Exit Sub
-        PDFLib.SaveToFile(PutSaveKak)
+        If PDFLib.SaveToFile(PutSaveKak) = 0 Then Exit Sub
         NameSaveNewFile = PutSaveKak
         ProverkaSaveAsJob = True
     End Sub

@@ -33,7 +33,7 @@ Public Class FOknoParentMerge
     Private Sub Button_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Start.Click
         On Error Resume Next
         If FOknoNumberPDF.Tablica.Rows.Count = 0 Then
-            MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, NamePrograma)
+            MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, NamePrograma)
             Exit Sub
         End If
         Prervat = False
@@ -44,7 +44,7 @@ Public Class FOknoParentMerge
     Private Sub Button_SaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_StartSaveAs.Click
         On Error Resume Next
         If FOknoNumberPDF.Tablica.Rows.Count = 0 Then
-            MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal, NamePrograma)
+            MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, NamePrograma)
             Exit Sub
         End If
         Prervat = False

@@ -30,7 +30,11 @@ Module FOknoParentMergeModul
 
         NameFileList = FOknoNumberPDF.Tablica.Item(StolbecName, 0).Value
         PutFileList = FOknoNumberPDF.Tablica.Item(StolbecFullPut, 0).Value
-        If PrervatProverka() = True Then Exit Sub
+        If PrervatProverka() = True Then
+            PDFLib.ClearFileList("NumberPDF_Group")
+            FOknoNumberPDF.ProgressBar.Visible = False
+            Exit Sub
+        End If
 
         AddProgressText(FOknoNumberPDF.MSG0011.Text)
 
@@ -81,23 +85,24 @@ Module FOknoParentMergeModul
         End If
 
         SaveRazdel = "\"
-        If LangPrograma = "jap" Then SaveRazdel = ""
+        If LangPrograma = "jap" Then SaveRazdel = "\"
 
         Dim OriginalPath As String = SavePoliePut
 
         SaveNameFile = OriginalPath & SaveRazdel & "Merge.pdf"
         SaveNameFile = ProverkaEstFileToNomer(SaveNameFile, OriginalPath & SaveRazdel & "Merge")
 
+        Dim Rezultat As Integer
         If FOknoParentMerge.Option_AlgoritmStandart.Checked = True Then
-            PDFLib.MergeFileList("NumberPDF_Group", SaveNameFile)
+            Rezultat = PDFLib.MergeFileList("NumberPDF_Group", SaveNameFile)
         End If
 
         If FOknoParentMerge.Option_AlgoritmFast.Checked = True Then
-            PDFLib.MergeFileListFast("NumberPDF_Group", SaveNameFile)
+            Rezultat = PDFLib.MergeFileListFast("NumberPDF_Group", SaveNameFile)
         End If
 
         NameSaveNewFile = SaveNameFile
-        ProverkaSaveAsMerge = True
+        ProverkaSaveAsMerge = Rezultat <> 0
 
         Return SaveNameFile
     End Function
@@ -106,6 +111,7 @@ Module FOknoParentMergeModul
         On Error Resume Next
         Dim SaveNameFile As String = ""
         Dim OutputVFile As String = ""
+        Dim Rezultat As Integer
 
         Dim dlg As New SaveFileDialog()
         dlg.FileName = PDFNameFile
@@ -115,7 +121,7 @@ Module FOknoParentMergeModul
             SaveNameFile = dlg.FileName
 
             If FOknoParentMerge.Option_AlgoritmStandart.Checked = True Then
-                PDFLib.MergeFileList("NumberPDF_Group", SaveNameFile)
+                Rezultat = PDFLib.MergeFileList("NumberPDF_Group", SaveNameFile)
             End If
 
             If FOknoParentMerge.Option_AlgoritmFast.Checked = True Then
@@ -131,17 +137,18 @@ Module FOknoParentMergeModul
                     End If
                 Next
 
-                If ProversaEst = True Then PDFLib.MergeFileList("NumberPDF_Group", SaveNameFile)
-                If ProversaEst = False Then PDFLib.MergeFileListFast("NumberPDF_Group", SaveNameFile)
+                If ProversaEst = True Then Rezultat = PDFLib.MergeFileList("NumberPDF_Group", SaveNameFile)
+                If ProversaEst = False Then Rezultat = PDFLib.MergeFileListFast("NumberPDF_Group", SaveNameFile)
             End If
 
-            ProverkaSaveAsMerge = True
+            ProverkaSaveAsMerge = Rezultat <> 0
             NameSaveNewFile = SaveNameFile
 
             OutputVFile = SaveNameFile
         Else
             ProverkaSaveAsMerge = False
         End If
+        dlg.Dispose()
 
         Return OutputVFile
     End Function

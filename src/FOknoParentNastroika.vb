@@ -38,9 +38,9 @@ Public Class FOknoParentNastroika
     Private Sub Button_Save_Click(sender As Object, e As EventArgs) Handles Button_Save.Click
         On Error Resume Next
 
-        FOknoParentNastroikaModulINI.SubSohranitNastroikiOknoParentNastroika()
-
-        MsgBox(MSGsave.Text, MsgBoxStyle.Information, NamePrograma)
+        If FOknoParentNastroikaModulINI.SubSohranitNastroikiOknoParentNastroika() = True Then
+            MsgBox(MSGsave.Text, MsgBoxStyle.Information, NamePrograma)
+        End If
     End Sub
 
     Private Sub Button_ShowNews_Click(sender As Object, e As EventArgs) Handles Button_ShowNews.Click

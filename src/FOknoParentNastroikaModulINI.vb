@@ -1,6 +1,6 @@
 Module FOknoParentNastroikaModulINI
 
-    Sub SubSohranitNastroikiOknoParentNastroika()
+    Function SubSohranitNastroikiOknoParentNastroika() As Boolean
         On Error Resume Next
 
         Dim FileINI$ = PutPapkaSaveOpenINI & kdmINI.FileINI
@@ -25,8 +25,9 @@ Module FOknoParentNastroikaModulINI
             UniWriteINI(FileINI, NameSekцii, "Check_DeystvieTransformFile_CheckState", CStr(.Check_DeystvieTransformFile.CheckState))
 
         End With
+        Return Err.Number = 0
 
-    End Sub
+    End Function
 
     Sub SubSohranitNastroikiOknoXYForm()
         On Error Resume Next

@@ -122,7 +122,7 @@ Module FOknoParentNumberModulStart
         Dim PutSave As String = PutPreview
         If PutSave = Zera2 Then PutSave = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), NumberSaveAs)
         If PutSave <> Zera2 Then
-            PDFLib.SaveToFile(PutSave)
+            If PDFLib.SaveToFile(PutSave) = 0 Then PutSave = Zera2
         End If
         PDFLib.RemoveDocument(readFile)
         If PutSave = Zera2 Or PutPreview <> Zera2 Then

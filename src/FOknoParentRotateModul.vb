@@ -47,8 +47,7 @@ Module FOknoParentRotateModul
         If PrervatProverka() = False Then
             Call AddProgressText(FOknoNumberPDF.MSG0011.Text)
             Dim SaveFileName As String = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), RotateSaveAs)
-            If SaveFileName <> Zera2 Then
-                PDFLib.SaveToFile(SaveFileName)
+            If SaveFileName <> Zera2 AndAlso PDFLib.SaveToFile(SaveFileName) <> 0 Then
                 NameSaveNewFile = SaveFileName
                 ProverkaSaveAsRotate = True
             End If

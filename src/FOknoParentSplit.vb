@@ -78,7 +78,7 @@ Public Class FOknoParentSplit
       On Error Resume Next
 
       If FOknoNumberPDF.Tablica.Rows.Count = 0 Then
-          MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxstyle.SystemModal + MsgBoxstyle.Question + MsgBoxstyle.Critical, NamePrograma)
+          MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxstyle.SystemModal + MsgBoxstyle.Critical, NamePrograma)
           Exit Sub
       End If
 

@@ -62,7 +62,7 @@ Module FOknoParentSplitModul
                 Else
                     SaveFileName = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile) & "_" & Chasti(n - 1), False)
                 End If
-                PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Password, SaveFileName, Chasti(n - 1).Trim(","c), 0)
+                If PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Password, SaveFileName, Chasti(n - 1).Trim(","c), 0) = 0 Then Continue For
                 NameSaveNewFile = SaveFileName
                 ProverkaSaveSplit = True
             Next

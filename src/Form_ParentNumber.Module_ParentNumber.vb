@@ -102,7 +102,7 @@ Module FOknoParentNumberModul
             'если текст с переносами то его обрабатываем
             Dim i As Integer
             Dim TextFinal As String = ""
-            If InStr(1, MyString, vbCrLf, vbTextCompare) <> 0 Then 'есть знак разделения строк?
+            If InStr(1, MyString, vbCrLf, vbTextCompare) <> 0 And .Check_OnlyPodlojka.Checked = False Then 'есть знак разделения строк?
                 Dim TextArray
                 TextArray = Split(MyString, vbCrLf, , vbTextCompare) 'делаем масив
                 'находим самую длинную строку
@@ -111,7 +111,7 @@ Module FOknoParentNumberModul
                     If i = 0 Then
                         TextFinal = TextFinal & TextArray(i)
                     Else
-                        TextFinal = TextFinal & "&#xA;" & TextArray(i)
+                        TextFinal = TextFinal & vbCrLf & TextArray(i)
                     End If
                     If DlinaShorohodaText <= Len(TextArray(i)) Then
                         DlinaShorohodaText = Len(TextArray(i))
@@ -255,16 +255,16 @@ Module FOknoParentNumberModul
     End Sub
 
     'функции смены яркости
-    Function ChangeColorBrightness(ByVal color As Color, ByVal correctionFactor As Integer) As Color
+    Function ChangeColorBrightness(ByVal color As Color, ByVal correctionFactor As Double) As Color
         Dim red As Integer = color.R
         Dim green As Integer = color.G
         Dim blue As Integer = color.B
 
         If (correctionFactor < 0) Then
             correctionFactor = 1 + (correctionFactor / 100)
-            red = red * (correctionFactor / 100)
-            green = green * (correctionFactor / 100)
-            blue = blue * (correctionFactor / 100)
+            red = red * correctionFactor
+            green = green * correctionFactor
+            blue = blue * correctionFactor
         Else
             red = (255 - red) * correctionFactor / 100 + red
             green = (255 - green) * correctionFactor / 100 + green

@@ -16,17 +16,17 @@ Module ModulAPIUnicode
     Public Function UnicodeDeleteFile(ByVal PutFail As String) As Boolean
         On Error Resume Next
         IO.File.Delete(PutFail)
-        Return True
+        Return Err.Number = 0
     End Function
     Public Function UnicodeCopyFile(ByVal PutFailOriginal As String, ByVal PutFailNew As String) As Boolean
         On Error Resume Next
         IO.File.Copy(PutFailOriginal, PutFailNew, True)
-        Return True
+        Return Err.Number = 0
     End Function
     Public Function UnicodeMoveFile(ByVal PutFailOriginal As String, ByVal PutFailNew As String) As Boolean
         On Error Resume Next
         IO.File.Move(PutFailOriginal, PutFailNew)
-        Return True
+        Return Err.Number = 0
     End Function
     Public Function UnicodeNaitiPapku(ByVal strPathName As String) As Boolean
         On Error Resume Next
@@ -45,7 +45,7 @@ Module ModulAPIUnicode
         On Error Resume Next
         If UnicodeNaitiPapku(PutFolder) Then
             IO.Directory.Delete(PutFolder, True)
-            Return True
+            Return Err.Number = 0
         Else
             Return False
         End If
@@ -53,7 +53,7 @@ Module ModulAPIUnicode
     Public Function UnicodeCopyFolder(ByVal PutFailOriginal As String, ByVal PutFailNew As String) As Boolean
         On Error Resume Next
         My.Computer.FileSystem.CopyDirectory(PutFailOriginal, PutFailNew)
-        Return True
+        Return Err.Number = 0
     End Function
     Public Function UnicodeCountFileAllFolder(ByVal strPathName As String, ByVal type As String) As Integer
         On Error Resume Next
@@ -68,12 +68,12 @@ Module ModulAPIUnicode
         Using file As System.IO.StreamWriter = IO.File.AppendText(PutFail)
             file.WriteLine(NewString)
         End Using
-        Return True
+        Return Err.Number = 0
     End Function
-    Public Function UnicodeSizeFile(ByVal PutFail As String) As Integer
+    Public Function UnicodeSizeFile(ByVal PutFail As String) As Long
         On Error Resume Next
         Dim File As New IO.FileInfo(PutFail)
-        Return CInt(File.Length)
+        Return File.Length
     End Function
     Public Sub UnicodeOpenFileFolder(ByVal PutFail As String)
         On Error Resume Next

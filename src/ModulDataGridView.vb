@@ -519,13 +519,13 @@ Module ModulDataGridView
             If compareResult = 0 Then
                 compareResult = StrCmpLogicalW(s3sort1, s3sort2)
             End If
-            ' CDbl parses with the current culture, so the decimal separator must match it. As
+            ' CDbl_Text reads "." or "," and takes empty or non-numeric text as 0. As
             ' numbers 2.5 sorts before 10, and as plain text "10" would sort first.
             If compareResult = 0 Then
-                compareResult = CDbl(s4sort1).CompareTo(CDbl(s4sort2))
+                compareResult = CDbl_Text(s4sort1).CompareTo(CDbl_Text(s4sort2))
             End If
             If compareResult = 0 Then
-                compareResult = CDbl(s5sort1).CompareTo(CDbl(s5sort2))
+                compareResult = CDbl_Text(s5sort1).CompareTo(CDbl_Text(s5sort2))
             End If
             Return compareResult * sortOrderModifier
         End Function

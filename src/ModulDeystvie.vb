@@ -16,16 +16,16 @@ Module ModulDeystvie
 
         If FOknoParentNastroika.Check_DeystvieZamenaFont.Checked = True Then
             Znachenie = PDFLib.ReplaceFonts(Colichestvo10)
-            MsgBox(Znachenie)
+            If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
         End If
         Znachenie = PDFLib.CompressContent
-        MsgBox(Znachenie)
+        If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
         Znachenie = PDFLib.CompressImages(Colichestvo1)
-        MsgBox(Znachenie)
+        If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
         Znachenie = PDFLib.CompressFonts(Colichestvo1)
-        MsgBox(Znachenie)
+        If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
         Znachenie = PDFLib.SaveToFile(PolniiPutFail)
-        MsgBox(Znachenie)
+        If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
         PDFLib.RemoveDocument(readFile)
         PDFLib.RemoveDocument(PDFLib.SelectedDocument)
 

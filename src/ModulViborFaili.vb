@@ -49,7 +49,7 @@ Module ModulViborFaili
 			Application.DoEvents()
 			Application.DoEvents()
 
-			If System.IO.Path.GetExtension(tempname) = ".pdf" Then
+			If LCase(System.IO.Path.GetExtension(tempname)) = ".pdf" Then
 				Call SubVstavitStrokiVTablicu(System.IO.Path.GetFileName(tempname), tempname)
 			End If
 			contCount += 1
@@ -115,6 +115,7 @@ Module ModulViborFaili
 			Else
 				PapkaName = System.IO.Directory.GetFiles(Path, pdf, System.IO.SearchOption.TopDirectoryOnly)
 			End If
+			If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, NamePrograma) : Exit Sub
 			FOknoNumberPDF.ProgressBar.Visible = True
 			FOknoNumberPDF.ProgressBar.Maximum = PapkaName.Length
 			For i = 0 To PapkaName.Length - 1

@@ -157,6 +157,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub NumericSortPutsEmptyCellBeforeNumbers()
+        TestApp.Run(Sub()
+                        Dim Grid As New DataGridView With {.ColumnCount = 5, .AllowUserToAddRows = False}
+                        Grid.Rows.Add("x", "x", "x", "", "0")
+                        Grid.Rows.Add("x", "x", "x", "2.5", "0")
+                        Global.NumberPDF.ModulDataGridView.SortStolbec1 = 0
+                        Global.NumberPDF.ModulDataGridView.SortStolbec2 = 1
+                        Global.NumberPDF.ModulDataGridView.SortStolbec3 = 2
+                        Global.NumberPDF.ModulDataGridView.SortStolbec4 = 3
+                        Global.NumberPDF.ModulDataGridView.SortStolbec5 = 4
+                        Dim Comparer As New Global.NumberPDF.ModulDataGridView.RowComparer5YXXY()
+                        Assert.True(Comparer.Compare(Grid.Rows(0), Grid.Rows(1)) < 0)
+                        Assert.True(Comparer.Compare(Grid.Rows(1), Grid.Rows(0)) > 0)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ThumbnailShowsActiveFile()
         TestApp.Run(Sub()
                         Dim Dir As String = TestApp.NewDir()

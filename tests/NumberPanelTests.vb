@@ -30,6 +30,9 @@ Public Class NumberPanelTests
                             Assert.Equal("pIV", .Label_KartinkaNomer.Text)
                             .Option_TipTextBukva.Checked = True
                             Assert.Equal("pD", .Label_KartinkaNomer.Text)
+                            .Text_PrefixText.Text = "a" & vbCrLf & "p"
+                            .Option_UgolPravNiz.PerformClick()
+                            Assert.Equal("a" & vbCrLf & "pD", .Label_KartinkaNomer.Text)
                             .Text_PrefixText.Text = ""
                             .Text_StartNomer.Text = "1"
                             .Option_TipTextArabic.Checked = True

@@ -111,6 +111,20 @@ Public Class NumberingTests
     End Sub
 
     <Fact>
+    Public Sub FontActionAfterNumberingShowsNoMessagePerStep()
+        TestApp.Run(Sub()
+                        Dim Check As CheckBox = TestApp.Forms.FOknoParentNastroika.Check_DeystvieZamenaFont
+                        Dim Was As Boolean = Check.Checked
+                        Check.Checked = True
+                        TestApp.Messages.Clear()
+                        Dim FileName As String = RunNumber(Sub(f) f.Text_SuffixText.Text = "", 1)(0)
+                        Check.Checked = Was
+                        Assert.Empty(TestApp.Messages)
+                        Assert.Contains("Page 1", TestApp.PdfText(FileName))
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EmptyListAndUnreadableFile()
         TestApp.Run(Sub()
                         TestApp.Forms.FOknoNumberPDF.Tablica.Rows.Clear()

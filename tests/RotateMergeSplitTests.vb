@@ -118,6 +118,70 @@ Public Class RotateMergeSplitTests
                     End Sub)
     End Sub
 
+    ' A file-name cell that presses the Merge panel's Stop the first time the armed cell is read.
+    Private Class StopCell
+        Inherits DataGridViewTextBoxCell
+        Public Armed As Boolean
+        Protected Overrides Function GetValue(ByVal rowIndex As Integer) As Object
+            If Armed Then
+                Armed = False
+                TestApp.Forms.FOknoParentMerge.Button_Stop.PerformClick()
+            End If
+            Return MyBase.GetValue(rowIndex)
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub MergeStoppedWhileListingLeavesNothingForTheNextMerge()
+        TestApp.Run(Sub()
+                        Dim Dir As String = TestApp.NewDir()
+                        TestApp.AddFiles(TestApp.MakePdf(Path.Combine(Dir, "a.pdf"), 1, 300), TestApp.MakePdf(Path.Combine(Dir, "b.pdf"), 1, 400))
+                        Dim Folder As String = SaveFolder()
+                        Dim Grid As DataGridView = TestApp.Forms.FOknoNumberPDF.Tablica
+                        Dim Cell As New StopCell With {.Value = Grid.Item(1, 1).Value}
+                        Grid.Rows(1).Cells(1) = Cell
+                        Grid.Refresh()
+                        Application.DoEvents()
+                        Cell.Armed = True
+                        With TestApp.Forms.FOknoParentMerge
+                            .SubStartForm()
+                            .Option_AllFile.Checked = True
+                            .Button_Start.PerformClick()
+                            Assert.False(Cell.Armed)
+                            Assert.Equal("", Names(Folder))
+                            Assert.False(TestApp.Forms.FOknoNumberPDF.ProgressBar.Visible)
+                            TestApp.AddFiles(TestApp.MakePdf(Path.Combine(Dir, "c.pdf"), 1, 500))
+                            .Button_Start.PerformClick()
+                        End With
+                        Assert.Equal("500", Widths(Path.Combine(Folder, "Merge.pdf")))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MergeInJapaneseKeepsFolderAndFailedMergeIsNotReportedDone()
+        TestApp.Run(Sub()
+                        TestApp.AddFiles(TestApp.MakePdf(Path.Combine(TestApp.NewDir(), "a.pdf"), 1))
+                        Dim Folder As String = SaveFolder()
+                        Dim Lang As String = Global.NumberPDF.ModulAPIPublic.LangPrograma
+                        With TestApp.Forms.FOknoParentMerge
+                            .SubStartForm()
+                            .Option_AllFile.Checked = True
+                            .Option_AlgoritmStandart.Checked = True
+                            Global.NumberPDF.ModulAPIPublic.LangPrograma = "jap"
+                            .Button_Start.PerformClick()
+                            Global.NumberPDF.ModulAPIPublic.LangPrograma = Lang
+                            Assert.Equal("Merge.pdf", Names(Folder))
+                            ' the next free name is taken by a folder, so the merged file can't be written
+                            Directory.CreateDirectory(Path.Combine(Folder, "Merge(1).pdf"))
+                            TestApp.Forms.FOknoParentNastroika.Check_ShowMsgJob.Checked = True
+                            TestApp.Messages.Clear()
+                            .Button_Start.PerformClick()
+                            TestApp.Forms.FOknoParentNastroika.Check_ShowMsgJob.Checked = False
+                        End With
+                        Assert.DoesNotContain(TestApp.Forms.FOknoNumberPDF.MSG0021.Text, TestApp.Messages)
+                    End Sub)
+    End Sub
+
     <Fact>
     Public Sub MergeSettingsComeBackFromProfile()
         TestApp.Run(Sub()
