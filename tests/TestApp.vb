@@ -56,6 +56,8 @@ Friend Module TestApp
         Try
             Dim Config As String = NewDir()
             Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Config)
+            ' Mono's file dialogs open in the desktop folder and refuse every name where it is missing.
+            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop, Environment.SpecialFolderOption.DoNotVerify))
             Dim Closer As New System.Windows.Forms.Timer With {.Interval = 100}
             AddHandler Closer.Tick, AddressOf CloseDialogs
             Closer.Start()
