@@ -6,46 +6,44 @@ Module FOknoParentExportModulINI
 
         On Error Resume Next
 
-        Dim ПутьНастройки As String = PutPapkaProfil + ProfilOknoParentExportIniПуть
-        Dim ПутьСтруктура As String = ProfilOknoParentExportIniПутьСтруктура
+        Dim PutIniLocal As String = PutPapkaProfil + ProfilOknoParentExportIni
+        Dim NameSectionLocal As String = ProfilOknoParentExportSekcia
 
-        If UnicodeNaitiFail(ПутьНастройки) = False Then
+        If UnicodeNaitiFail(PutIniLocal) = False Then
 
-            UnicodeSozdatFile(ПутьНастройки)
+            UnicodeSozdatFile(PutIniLocal)
 
         End If
 
         With FOknoParentExport
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportFileAllПутьИмя, .Option_FileAll.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportFileAll, .Option_FileAll.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportFileActivПутьИмя, .Option_FileActiv.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportFileActiv, .Option_FileActiv.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportAllPageПутьИмя, .Option_AllPage.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportAllPage, .Option_AllPage.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportViborPageПутьИмя, .Option_ViborPage.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportViborPage, .Option_ViborPage.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportViborPageStringПутьИмя, .Text_ViborPage.Text)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportViborPageString, .Text_ViborPage.Text)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportBMPПутьИмя, .Option_ExportBMP.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportBMP, .Option_ExportBMP.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportJPEGПутьИмя, .Option_ExportJPEG.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportJPEG, .Option_ExportJPEG.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportWMFПутьИмя, .Option_ExportWMF.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportWMF, .Option_ExportWMF.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportWMFПутьИмя, .Option_ExportWMF.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportEMF, .Option_ExportEMF.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportEMFПутьИмя, .Option_ExportEMF.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportEPS, .Option_ExportEPS.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportEPSПутьИмя, .Option_ExportEPS.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportPNG, .Option_ExportPNG.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportPNGПутьИмя, .Option_ExportPNG.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportGIF, .Option_ExportGIF.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportGIFПутьИмя, .Option_ExportGIF.Checked)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportTIFF, .Option_ExportTIFF.Checked)
 
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportTIFFПутьИмя, .Option_ExportTIFF.Checked)
-
-            UniWriteINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportKachestvoСлайдПутьИмя, .Slider_KachestvoExport.Value)
+            UniWriteINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportKachestvo, .Slider_KachestvoExport.Value)
 
         End With
 
@@ -57,38 +55,38 @@ Module FOknoParentExportModulINI
 
         On Error Resume Next
 
-        Dim ПутьНастройки As String = PutPapkaProfil + ProfilOknoParentExportIniПуть
-        Dim ПутьСтруктура As String = ProfilOknoParentExportIniПутьСтруктура
+        Dim PutIniLocal As String = PutPapkaProfil + ProfilOknoParentExportIni
+        Dim NameSectionLocal As String = ProfilOknoParentExportSekcia
 
         With FOknoParentExport
 
-            .Option_FileAll.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportFileAllПутьИмя, .Option_FileAll.Checked)
+            .Option_FileAll.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportFileAll, .Option_FileAll.Checked)
 
-            .Option_FileActiv.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportFileActivПутьИмя, .Option_FileActiv.Checked)
+            .Option_FileActiv.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportFileActiv, .Option_FileActiv.Checked)
 
-            .Option_AllPage.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportAllPageПутьИмя, .Option_AllPage.Checked)
+            .Option_AllPage.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportAllPage, .Option_AllPage.Checked)
 
-            .Option_ViborPage.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportViborPageПутьИмя, .Option_ViborPage.Checked)
+            .Option_ViborPage.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportViborPage, .Option_ViborPage.Checked)
 
-            .Text_ViborPage.Text = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportViborPageStringПутьИмя, .Text_ViborPage.Text)
+            .Text_ViborPage.Text = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportViborPageString, .Text_ViborPage.Text)
 
-            .Option_ExportBMP.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportBMPПутьИмя, .Option_ExportBMP.Checked)
+            .Option_ExportBMP.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportBMP, .Option_ExportBMP.Checked)
 
-            .Option_ExportJPEG.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportJPEGПутьИмя, .Option_ExportJPEG.Checked)
+            .Option_ExportJPEG.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportJPEG, .Option_ExportJPEG.Checked)
 
-            .Option_ExportWMF.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportWMFПутьИмя, .Option_ExportWMF.Checked)
+            .Option_ExportWMF.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportWMF, .Option_ExportWMF.Checked)
 
-            .Option_ExportEMF.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportEMFПутьИмя, .Option_ExportEMF.Checked)
+            .Option_ExportEMF.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportEMF, .Option_ExportEMF.Checked)
 
-            .Option_ExportEPS.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportEPSПутьИмя, .Option_ExportEPS.Checked)
+            .Option_ExportEPS.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportEPS, .Option_ExportEPS.Checked)
 
-            .Option_ExportPNG.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportPNGПутьИмя, .Option_ExportPNG.Checked)
+            .Option_ExportPNG.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportPNG, .Option_ExportPNG.Checked)
 
-            .Option_ExportGIF.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportGIFПутьИмя, .Option_ExportGIF.Checked)
+            .Option_ExportGIF.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportGIF, .Option_ExportGIF.Checked)
 
-            .Option_ExportTIFF.Checked = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportExportTIFFПутьИмя, .Option_ExportTIFF.Checked)
+            .Option_ExportTIFF.Checked = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportExportTIFF, .Option_ExportTIFF.Checked)
 
-            .Slider_KachestvoExport.Value = UniGetINI(ПутьНастройки, ПутьСтруктура, ProfilOknoParentExportKachestvoСлайдПутьИмя, .Slider_KachestvoExport.Value)
+            .Slider_KachestvoExport.Value = UniGetINI(PutIniLocal, NameSectionLocal, ProfilOknoParentExportKachestvo, .Slider_KachestvoExport.Value)
 
         End With
 
