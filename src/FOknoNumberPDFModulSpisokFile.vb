@@ -12,7 +12,7 @@ Module FOknoNumberPDFModulSpisokFile
         On Error Resume Next
         Dim MFOpenFileDialog As New OpenFileDialog
         With MFOpenFileDialog
-            .Filter = Unicode_ProverkaProv
+            .Filter = FilterAllFiles
             .Multiselect = False
         End With
         FunctionDialogOpenFail = ""
@@ -26,7 +26,7 @@ Module FOknoNumberPDFModulSpisokFile
         On Error Resume Next
         Dim MFOpenFileDialog As New SaveFileDialog
         With MFOpenFileDialog
-            .Filter = Unicode_ProverkaProv
+            .Filter = FilterAllFiles
             .FileName = NameFile
         End With
         FunctionDialogSaveFail = ""

@@ -7,7 +7,7 @@ Public Class FOknoOProgramme
         TXT_Versia.Text = VersionPrograma
         Text_Email.Text = EmailPrograma
         TXT_Site.Text = SaitPrograma
-        If LangPrograma = Temer2 Then TXT_AboutRUS.Visible = True Else TXT_AboutRUS.Visible = False
+        If LangPrograma = LangProgramaRus Then TXT_AboutRUS.Visible = True Else TXT_AboutRUS.Visible = False
     End Sub
 
     Private Sub FOknoOProgramme_FormClosing(Sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -27,8 +27,7 @@ Public Class FOknoOProgramme
 
     Private Sub Label_Site_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXT_Site.Click
         On Error Resume Next
-        Dim retval As Integer
-        retval = ShellExecute(Me.Handle.ToInt32, Temer6, TXT_Site.Text, Temer7, Temer7, 5)
+        ShellExecute(Me.Handle.ToInt32, "open", TXT_Site.Text, "", "", SW_SHOW)
     End Sub
 
 End Class

@@ -68,13 +68,13 @@ Module FOknoParentDeleteModul
 
         On Error Resume Next
 
-        Dim TChisloPage As String = FOknoNumberPDF.Tablica.Item(StolbecName, FOknoNumberPDF.Tablica.CurrentCell.RowIndex).Value
+        Dim TNameFile As String = FOknoNumberPDF.Tablica.Item(StolbecName, FOknoNumberPDF.Tablica.CurrentCell.RowIndex).Value
         Dim TFullPut As String = FOknoNumberPDF.Tablica.Item(StolbecFullPut, FOknoNumberPDF.Tablica.CurrentCell.RowIndex).Value
         Dim TTypeFail As String = FOknoNumberPDF.Tablica.Item(StolbecTablFileDA, FOknoNumberPDF.Tablica.CurrentCell.RowIndex).Value
         If TTypeFail = NazvanieFailDA Then
-            Call SubDeleteDA(TChisloPage, TFullPut, DeleteSaveAs)
+            Call SubDeleteDA(TNameFile, TFullPut, DeleteSaveAs)
         Else
-            Call SubDelete(TChisloPage, TFullPut, DeleteSaveAs)
+            Call SubDelete(TNameFile, TFullPut, DeleteSaveAs)
         End If
 
     End Sub
@@ -84,24 +84,22 @@ Module FOknoParentDeleteModul
         On Error Resume Next
 
         With FOknoNumberPDF.Tablica
-            Dim TChisloPage As String
+            Dim TNameFile As String
             Dim TFullPut As String
             Dim TTypeFail As String = ""
-            Dim tstolbectype As Integer = StolbecTablFileDA
 
             For tstr As Integer = 0 To .RowCount - 1
                 If PrervatProverka() = True Then
                     Exit For
                 End If
                 Call SubVidelitStroku(FOknoNumberPDF.Tablica, tstr)
-                TChisloPage = FOknoNumberPDF.Tablica.Item(StolbecName, tstr).Value
+                TNameFile = FOknoNumberPDF.Tablica.Item(StolbecName, tstr).Value
                 TFullPut = FOknoNumberPDF.Tablica.Item(StolbecFullPut, tstr).Value
-                TTypeFail = FilePDF
-                TTypeFail = FOknoNumberPDF.Tablica.Item(tstolbectype, tstr).Value
+                TTypeFail = FOknoNumberPDF.Tablica.Item(StolbecTablFileDA, tstr).Value
                 If TTypeFail = NazvanieFailDA Then
-                    Call SubDeleteDA(TChisloPage, TFullPut, DeleteSaveAs)
+                    Call SubDeleteDA(TNameFile, TFullPut, DeleteSaveAs)
                 Else
-                    Call SubDelete(TChisloPage, TFullPut, DeleteSaveAs)
+                    Call SubDelete(TNameFile, TFullPut, DeleteSaveAs)
                 End If
             Next
         End With
@@ -117,7 +115,7 @@ Module FOknoParentDeleteModul
 
         readFile = PDFLib.LoadFromFile(PDFPolniiPutFail, Password)
         If readFile = 0 Then
-            MsgBox(NameMsgXline & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            MsgBox(NameMsgError & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
             Exit Sub
         End If
 
@@ -200,16 +198,16 @@ Module FOknoParentDeleteModul
                     Call UnicodeSozdatFolder(PutSaveKak)
                 End If
             Case 3
-                Papka = PutSaveKak & Zera1 & ParamSaveAs.SubFolderSaveKuda
+                Papka = PutSaveKak & RazdelitelPuti & ParamSaveAs.SubFolderSaveKuda
                 If UnicodeNaitiPapku(Papka) = False Then
                     Call UnicodeSozdatFolder(Papka)
                 End If
                 PutSaveKak = Papka
         End Select
-        FullSaveKakName = Zera1 & SaveNameFile & FilePDF1
-        Dim StarIMPputSaveFile As String = PutSaveKak
+        FullSaveKakName = RazdelitelPuti & SaveNameFile
+        Dim PutPapkaSave As String = PutSaveKak
         PutSaveKak = PutSaveKak & FullSaveKakName & FilePDF
-        PutSaveKak = ProverkaEstFileToNomer(PutSaveKak, StarIMPputSaveFile & FullSaveKakName)
+        PutSaveKak = ProverkaEstFileToNomer(PutSaveKak, PutPapkaSave & FullSaveKakName)
         If ParamSaveAs.SaveKuda = 4 Then
             PutSaveKak = PDFPolniiPutFail
         End If
@@ -223,7 +221,7 @@ Module FOknoParentDeleteModul
 
         On Error Resume Next
 
-        Dim SaveFileName As String = Zera2
+        Dim SaveFileName As String = ""
         Dim FileWer As New SaveFileDialog
         With FileWer
             .FileName = PDFNameFile
@@ -248,7 +246,7 @@ Module FOknoParentDeleteModul
 
         DAReadFile = PDFLib.DAOpenFile(PDFPolniiPutFail, Password)
         If DAReadFile = 0 Then
-            MsgBox(NameMsgXline & MSGNumberSystem000143 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            MsgBox(NameMsgError & MSGNumberSystem000143 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
             Exit Sub
         End If
 
@@ -331,16 +329,16 @@ Module FOknoParentDeleteModul
                     Call UnicodeSozdatFolder(PutSaveKak)
                 End If
             Case 3
-                Papka = PutSaveKak & Zera1 & ParamSaveAs.SubFolderSaveKuda
+                Papka = PutSaveKak & RazdelitelPuti & ParamSaveAs.SubFolderSaveKuda
                 If UnicodeNaitiPapku(Papka) = False Then
                     Call UnicodeSozdatFolder(Papka)
                 End If
                 PutSaveKak = Papka
         End Select
-        FullSaveKakName = Zera1 & SaveNameFile & FilePDF1
-        Dim StarIMPputSaveFile As String = PutSaveKak
+        FullSaveKakName = RazdelitelPuti & SaveNameFile
+        Dim PutPapkaSave As String = PutSaveKak
         PutSaveKak = PutSaveKak & FullSaveKakName & FilePDF
-        PutSaveKak = ProverkaEstFileToNomer(PutSaveKak, StarIMPputSaveFile & FullSaveKakName)
+        PutSaveKak = ProverkaEstFileToNomer(PutSaveKak, PutPapkaSave & FullSaveKakName)
         If ParamSaveAs.SaveKuda = 4 Then
             PutSaveKak = PDFPolniiPutFail
         End If
@@ -354,7 +352,7 @@ Module FOknoParentDeleteModul
 
         On Error Resume Next
 
-        Dim SaveFileName As String = Zera2
+        Dim SaveFileName As String = ""
         Dim FileWer As New SaveFileDialog
         With FileWer
             .FileName = PDFNameFile
@@ -386,20 +384,20 @@ Module FOknoParentDeleteModul
                     Call UnicodeSozdatFolder(PutSaveKak)
                 End If
             Case 3
-                Papka = PutSaveKak & Zera1 & ParamSaveAs.SubFolderSaveKuda
+                Papka = PutSaveKak & RazdelitelPuti & ParamSaveAs.SubFolderSaveKuda
                 If UnicodeNaitiPapku(Papka) = False Then
                     Call UnicodeSozdatFolder(Papka)
                 End If
                 PutSaveKak = Papka
         End Select
-        FullSaveKakName = Zera1 & SaveNameFile & FilePDF1
-        Dim StarIMPputSaveFile As String = PutSaveKak
+        FullSaveKakName = RazdelitelPuti & SaveNameFile
+        Dim PutPapkaSave As String = PutSaveKak
         PutSaveKak = PutSaveKak & FullSaveKakName & FilePDF
-        PutSaveKak = ProverkaEstFileToNomer(PutSaveKak, StarIMPputSaveFile & FullSaveKakName)
+        PutSaveKak = ProverkaEstFileToNomer(PutSaveKak, PutPapkaSave & FullSaveKakName)
         If ParamSaveAs.SaveKuda = 4 Then
             PutSaveKak = PDFPolniiPutFail
         End If
-        If PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Zera2, PutSaveKak, OstavitStranica, 0) = 0 Then Exit Sub
+        If PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Password, PutSaveKak, OstavitStranica, 0) = 0 Then Exit Sub
         NameSaveNewFile = PutSaveKak
         ProverkaSaveAsDelete = True
 
@@ -409,7 +407,7 @@ Module FOknoParentDeleteModul
 
         On Error Resume Next
 
-        Dim SaveFileName As String = Zera2
+        Dim SaveFileName As String = ""
         Dim FileWer As New SaveFileDialog
         With FileWer
             .FileName = PDFNameFile
@@ -417,7 +415,7 @@ Module FOknoParentDeleteModul
             .Filter = FilterSaveAsPDF
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                 SaveFileName = .FileName
-                If PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Zera2, SaveFileName, OstavitStranica, 0) = 0 Then Exit Sub
+                If PDFLib.ExtractFilePagesEx(PDFPolniiPutFail, Password, SaveFileName, OstavitStranica, 0) = 0 Then Exit Sub
                 ProverkaSaveAsDelete = True
             End If
         End With

@@ -30,10 +30,10 @@ Module FOknoParentExportModul
             ExportDPI = .Slider_KachestvoExport.Value * 50
         End With
 
-        ExportPapka = Zera2
+        ExportPapka = ""
         If SaveAs = True Then
-            ExportPapka = ClassFolderSelectDialog.Show(FOknoNumberPDF.Handle, Zera2, Zera2).FileName
-            If ExportPapka = Zera2 Then Exit Sub
+            ExportPapka = ClassFolderSelectDialog.Show(FOknoNumberPDF.Handle, "", "").FileName
+            If ExportPapka = "" Then Exit Sub
         End If
 
         ProverkaSaveExport = False
@@ -59,21 +59,21 @@ Module FOknoParentExportModul
 
         Dim readFile As Integer = PDFLib.LoadFromFile(PDFPolniiPutFail, Password)
         If readFile = 0 Then
-            MsgBox(NameMsgXline & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            MsgBox(NameMsgError & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
             Exit Sub
         End If
 
         Dim SaveNameFile As String = System.IO.Path.GetFileNameWithoutExtension(PDFNameFile)
         Dim Papka As String = ExportPapka
-        If Papka = Zera2 Then
+        If Papka = "" Then
             Papka = System.IO.Path.GetDirectoryName(PDFPolniiPutFail)
             Select Case ParamSaveAs.SaveKuda
                 Case 2
                     Papka = ParamSaveAs.FolderSaveKuda
                 Case 3
-                    Papka = Papka & Zera1 & ParamSaveAs.SubFolderSaveKuda
+                    Papka = Papka & RazdelitelPuti & ParamSaveAs.SubFolderSaveKuda
                 Case 5
-                    Papka = Papka & Zera1 & SaveNameFile
+                    Papka = Papka & RazdelitelPuti & SaveNameFile
             End Select
         End If
         If UnicodeNaitiPapku(Papka) = False Then
@@ -92,7 +92,7 @@ Module FOknoParentExportModul
             If ExportViborPage = True And FunctionGetTolkoStranici(idx) = False Then
                 Continue For
             End If
-            Dim PutSave As String = Papka & Zera1 & SaveNameFile & "_" & idx
+            Dim PutSave As String = Papka & RazdelitelPuti & SaveNameFile & "_" & idx
             PutSave = ProverkaEstFileToNomer(PutSave & ExportRashirenie(ExportFormat), PutSave)
             If PDFLib.RenderPageToFile(ExportDPI, idx, ExportFormat, PutSave) <> 0 Then
                 NameSaveNewFile = PutSave

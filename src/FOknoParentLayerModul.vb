@@ -66,7 +66,7 @@ Module FOknoParentLayerModul
         On Error Resume Next
         Dim readFile As Integer = PDFLib.LoadFromFile(PDFPolniiPutFail, Password)
         If readFile = 0 Then
-            MsgBox(NameMsgXline & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            MsgBox(NameMsgError & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
             Exit Sub
         End If
         FOknoNumberPDF.ProgressBar.Value = 0
@@ -84,7 +84,7 @@ Module FOknoParentLayerModul
     Private Sub SubSaveJobPDF(ByVal PDFNameFile As String, ByVal PDFPolniiPutFail As String, ByVal JobSaveAs As Boolean)
         On Error Resume Next
         Dim PutSaveKak As String = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), JobSaveAs)
-        If PutSaveKak = Zera2 Then Exit Sub
+        If PutSaveKak = "" Then Exit Sub
         If PDFLib.SaveToFile(PutSaveKak) = 0 Then Exit Sub
         NameSaveNewFile = PutSaveKak
         ProverkaSaveAsJob = True

@@ -1,7 +1,7 @@
 Module FOknoParentMergeModulINI
     Sub SubSohranitNastroikiOknoParentMerge()
         On Error Resume Next
-        Dim PutINI As String = PutPapkaProfil & Zera1 & PutINIFileProgramm
+        Dim PutINI As String = PutPapkaProfil & RazdelitelPuti & PutINIFileProgramm
         Dim Sekciia As String = "FOknoParentMerge"
         If Not UnicodeNaitiFail(PutINI) Then UnicodeSozdatFile(PutINI)
         With FOknoParentMerge
@@ -15,7 +15,7 @@ Module FOknoParentMergeModulINI
 
     Sub SubPoluchitNastroikiOknoParentMerge()
         On Error Resume Next
-        Dim PutINI As String = PutPapkaProfil & Zera1 & PutINIFileProgramm
+        Dim PutINI As String = PutPapkaProfil & RazdelitelPuti & PutINIFileProgramm
         Dim Sekciia As String = "FOknoParentMerge"
         With FOknoParentMerge
             .Option_AllFile.Checked = CBool(UniGetINI(PutINI, Sekciia, "Option_AllFile.Checked", .Option_AllFile.Checked))

@@ -43,7 +43,7 @@ Module FOknoParentNumberModulINI
 
     Public Sub SubSohranitNastroikiOknoParentNumber()
         On Error Resume Next
-        Dim PutIniLocal As String = PutPapkaProfil & Zera1 & "FOknoParentNumber.ini"
+        Dim PutIniLocal As String = PutPapkaProfil & RazdelitelPuti & "FOknoParentNumber.ini"
         Dim NameSectionLocal As String = "Настройки окна 'FOknoParentNumber'"
         If Not UnicodeNaitiFail(PutIniLocal) Then UnicodeSozdatFile(PutIniLocal)
         Dim Spisok As Object() = SpisokNastroek()
@@ -54,7 +54,7 @@ Module FOknoParentNumberModulINI
 
     Public Sub SubPoluchitNastroikiOknoParentNumber()
         On Error Resume Next
-        Dim PutIniLocal As String = PutPapkaProfil & Zera1 & "FOknoParentNumber.ini"
+        Dim PutIniLocal As String = PutPapkaProfil & RazdelitelPuti & "FOknoParentNumber.ini"
         Dim NameSectionLocal As String = "Настройки окна 'FOknoParentNumber'"
         Dim Spisok As Object() = SpisokNastroek()
         For i As Integer = 0 To UBound(Spisok) Step 2

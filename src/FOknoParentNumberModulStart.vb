@@ -22,10 +22,10 @@ Module FOknoParentNumberModulStart
                         Exit For
                     End If
                     Call SubVidelitStroku(FOknoNumberPDF.Tablica, tstr)
-                    Call SubNumberFile(.Item(StolbecName, tstr).Value, .Item(StolbecFullPut, tstr).Value, NumberSaveAs, Zera2)
+                    Call SubNumberFile(.Item(StolbecName, tstr).Value, .Item(StolbecFullPut, tstr).Value, NumberSaveAs, "")
                 Next
             Else
-                Call SubNumberFile(.Item(StolbecName, .CurrentCell.RowIndex).Value, .Item(StolbecFullPut, .CurrentCell.RowIndex).Value, NumberSaveAs, Zera2)
+                Call SubNumberFile(.Item(StolbecName, .CurrentCell.RowIndex).Value, .Item(StolbecFullPut, .CurrentCell.RowIndex).Value, NumberSaveAs, "")
             End If
         End With
         SubKonecJob(ProverkaSaveAsNumber, NameSaveNewFile, FOknoNumberPDF.MSG0019.Text, FOknoNumberPDF.MSG0018.Text)
@@ -61,7 +61,7 @@ Module FOknoParentNumberModulStart
 
         FOknoViewer.Show()
         FOknoViewer.Text = NameFile
-        FOknoViewer.ControlViewerPDF.Algoritm = Zera2
+        FOknoViewer.ControlViewerPDF.Algoritm = ""
         FOknoViewer.ControlViewerPDF.SubStart("1", PutFile, False)
 
     End Sub
@@ -73,7 +73,7 @@ Module FOknoParentNumberModulStart
 
         Dim readFile As Integer = PDFLib.LoadFromFile(PDFPolniiPutFail, Password)
         If readFile = 0 Then
-            MsgBox(NameMsgXline & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            MsgBox(NameMsgError & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
             Exit Sub
         End If
 
@@ -91,8 +91,8 @@ Module FOknoParentNumberModulStart
                 PageEnd = CountPostraniy
             End If
             Dim Shrift As String = .Combo_Shrift.Text
-            Dim Stil As String = IIf(.Check_TextJirnii.Checked, "Bold", Zera2) & IIf(.Check_TextKursiv.Checked, "Italic", Zera2)
-            If Stil <> Zera2 Then
+            Dim Stil As String = IIf(.Check_TextJirnii.Checked, "Bold", "") & IIf(.Check_TextKursiv.Checked, "Italic", "")
+            If Stil <> "" Then
                 Shrift = Shrift & "," & Stil
             End If
             Dim FontID As Integer = PDFLib.AddTrueTypeFont(Shrift, IIf(.Check_TextVnedrit.Checked, 1, 0))
@@ -120,12 +120,12 @@ Module FOknoParentNumberModulStart
         FOknoNumberPDF.ProgressBar.Visible = False
         Call AddProgressText(FOknoNumberPDF.MSG0011.Text)
         Dim PutSave As String = PutPreview
-        If PutSave = Zera2 Then PutSave = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), NumberSaveAs)
-        If PutSave <> Zera2 Then
-            If PDFLib.SaveToFile(PutSave) = 0 Then PutSave = Zera2
+        If PutSave = "" Then PutSave = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), NumberSaveAs)
+        If PutSave <> "" Then
+            If PDFLib.SaveToFile(PutSave) = 0 Then PutSave = ""
         End If
         PDFLib.RemoveDocument(readFile)
-        If PutSave = Zera2 Or PutPreview <> Zera2 Then
+        If PutSave = "" Or PutPreview <> "" Then
             Exit Sub
         End If
         NameSaveNewFile = PutSave
@@ -156,13 +156,13 @@ Module FOknoParentNumberModulStart
 
             Dim Nomer As String = FunctionTipNomer(CStr(NomerTekushii))
             If .Check_VpisatNumberPage.Checked = False Then
-                Nomer = Zera2
+                Nomer = ""
             End If
-            Dim Vsego As String = Zera2
+            Dim Vsego As String = ""
             If .Check_VsegoStranic.Checked = True Then
                 Vsego = FunctionTipNomer(CStr(CountPostraniy))
             End If
-            Dim Stroki() As String = Split(Replace(.Text_PrefixText.Text & Nomer & .Text_SuffixText.Text & Vsego, vbCr, Zera2), vbLf)
+            Dim Stroki() As String = Split(Replace(.Text_PrefixText.Text & Nomer & .Text_SuffixText.Text & Vsego, vbCr, ""), vbLf)
             Dim VisotaStroki As Double = Razmer
             If .Check_PodlojkaUchetVisotaBukvi.Checked = True Then
                 VisotaStroki = PDFLib.GetTextHeight()

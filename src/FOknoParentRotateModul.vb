@@ -28,7 +28,7 @@ Module FOknoParentRotateModul
 
         Dim readFile As Integer = PDFLib.LoadFromFile(PDFPolniiPutFail, Password)
         If readFile = 0 Then
-            MsgBox(NameMsgXline & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            MsgBox(NameMsgError & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
             Exit Sub
         End If
 
@@ -47,7 +47,7 @@ Module FOknoParentRotateModul
         If PrervatProverka() = False Then
             Call AddProgressText(FOknoNumberPDF.MSG0011.Text)
             Dim SaveFileName As String = FunctionPutSave(PDFNameFile, PDFPolniiPutFail, System.IO.Path.GetFileNameWithoutExtension(PDFNameFile), RotateSaveAs)
-            If SaveFileName <> Zera2 AndAlso PDFLib.SaveToFile(SaveFileName) <> 0 Then
+            If SaveFileName <> "" AndAlso PDFLib.SaveToFile(SaveFileName) <> 0 Then
                 NameSaveNewFile = SaveFileName
                 ProverkaSaveAsRotate = True
             End If
@@ -85,21 +85,21 @@ Module FOknoParentRotateModul
             FileWer.InitialDirectory = PutSaveKak
             FileWer.Filter = FilterSaveAsPDF
             If FileWer.ShowDialog = Windows.Forms.DialogResult.OK Then Return FileWer.FileName
-            Return Zera2
+            Return ""
         End If
 
         Select Case ParamSaveAs.SaveKuda
             Case 2
                 PutSaveKak = ParamSaveAs.FolderSaveKuda
             Case 3
-                PutSaveKak = PutSaveKak & Zera1 & ParamSaveAs.SubFolderSaveKuda
+                PutSaveKak = PutSaveKak & RazdelitelPuti & ParamSaveAs.SubFolderSaveKuda
             Case 4
-                Return PutSaveKak & Zera1 & SaveNameFile & System.IO.Path.GetExtension(PDFPolniiPutFail)
+                Return PutSaveKak & RazdelitelPuti & SaveNameFile & System.IO.Path.GetExtension(PDFPolniiPutFail)
             Case 5
-                PutSaveKak = PutSaveKak & Zera1 & System.IO.Path.GetFileNameWithoutExtension(PDFPolniiPutFail)
+                PutSaveKak = PutSaveKak & RazdelitelPuti & System.IO.Path.GetFileNameWithoutExtension(PDFPolniiPutFail)
         End Select
         If UnicodeNaitiPapku(PutSaveKak) = False Then Call UnicodeSozdatFolder(PutSaveKak)
-        Dim FullSaveKakName As String = PutSaveKak & Zera1 & SaveNameFile & FilePDF1
+        Dim FullSaveKakName As String = PutSaveKak & RazdelitelPuti & SaveNameFile
         Return ProverkaEstFileToNomer(FullSaveKakName & FilePDF, FullSaveKakName)
 
     End Function

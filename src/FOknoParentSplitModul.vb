@@ -22,7 +22,7 @@ Module FOknoParentSplitModul
 
         Dim readFile As Integer = PDFLib.LoadFromFile(PDFPolniiPutFail, Password)
         If readFile = 0 Then
-            MsgBox(NameMsgXline & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            MsgBox(NameMsgError & MSGNumberSystem000140 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
             Exit Sub
         End If
 
@@ -30,7 +30,7 @@ Module FOknoParentSplitModul
         FOknoNumberPDF.ProgressBar.Maximum = CountPostraniy
         FOknoNumberPDF.ProgressBar.Visible = True
         Dim Chasti As New List(Of String)
-        Dim Chast As String = Zera2
+        Dim Chast As String = ""
         With FOknoParentSplit
             ' Nomer chasti v imeni, kogda v faile mnogo stranic, inache nomer stranici
             Dim NomerChasti As Boolean = .Option_SplitPustoiPage.Checked Or (.Check_SplitOneFile.Checked And .Option_SplitOtdelnoPage.Checked = False)
@@ -42,15 +42,15 @@ Module FOknoParentSplitModul
                 If .Option_SplitPustoiPage.Checked = True Then
                     If FunctionPustoiPage(idx) = False Then
                         Chast = Chast & "," & idx
-                    ElseIf Chast <> Zera2 Then
+                    ElseIf Chast <> "" Then
                         Chasti.Add(Chast)
-                        Chast = Zera2
+                        Chast = ""
                     End If
                 ElseIf .Option_SplitOtdelnoPage.Checked = True Or (idx Mod 2 = 1) = .Option_SplitNeChetniePage.Checked Then
                     If NomerChasti = True Then Chast = Chast & "," & idx Else Chasti.Add(CStr(idx))
                 End If
             Next
-            If Chast <> Zera2 Then Chasti.Add(Chast)
+            If Chast <> "" Then Chasti.Add(Chast)
             PDFLib.RemoveDocument(readFile)
             If PrervatProverka() = True Then Exit Sub
 

@@ -7,22 +7,15 @@ Module ModulAPI
     Public FilePolniiPutLang As String = ""
 
     ' Imena i znachenia, kotorie chitaiut moduli programmi
-    Public Const Temer2 As String = "吒吴吱"
-    Public Const Temer6 As String = "open"
-    Public Const Temer7 As String = ""
-    Public Const Zera1 As String = "\"
-    Public Const Zera2 As String = ""
+    Public Const LangProgramaRus As String = "吒吴吱"
+    Public Const RazdelitelPuti As String = "\"
     Public Const FilePDF As String = ".pdf"
-    Public Const FilePDF1 As String = ""
     Public Const FormatPDFA As String = "_PDFA.pdf"
     Public Const FilterSaveAsPDF As String = "PDF (*.pdf)|*.pdf"
-    Public Const Unicode_ProverkaProv As String = "All files (*.*)|*.*"
+    Public Const FilterAllFiles As String = "All files (*.*)|*.*"
     Public Const Password As String = ""
-    Public Const Colichestvo0 As Integer = 0
-    Public Const Colichestvo1 As Integer = 1
-    Public Const Colichestvo10 As Integer = 10
     Public Const NazvanieFailDA As String = "DA"
-    Public Const NameMsgXline As String = "Error"
+    Public Const NameMsgError As String = "Error"
     Public Const MSGNumberSystem000139 As String = " 000139, code "
     Public Const MSGNumberSystem000140 As String = " 000140, code "
     Public Const MSGNumberSystem000141 As String = ". "
@@ -70,7 +63,7 @@ Module ModulAPI
 
     ' Papka dlia sohranenia nastroek
     Public Sub PutiFailovSohranenia()
-        PutPapkaSaveOpenINI = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & NamePapkaINISaveOpen & Zera1
+        PutPapkaSaveOpenINI = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & NamePapkaINISaveOpen & RazdelitelPuti
         UnicodeSozdatFolder(PutPapkaSaveOpenINI)
     End Sub
 

@@ -10,22 +10,22 @@ Module ModulDeystvie
         readFile = PDFLib.LoadFromFile(PolniiPutFail, Password)
 
         If readFile = 0 Then
-            MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
+            MsgBox(NameMsgError & MSGNumberSystem000139 & PDFLib.LastErrorCode & MSGNumberSystem000141 & FOknoNumberPDF.MSG0015.Text, MsgBoxStyle.Critical, NamePrograma)
             Exit Sub
         End If
 
         If FOknoParentNastroika.Check_DeystvieZamenaFont.Checked = True Then
-            Znachenie = PDFLib.ReplaceFonts(Colichestvo10)
-            If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
+            Znachenie = PDFLib.ReplaceFonts(10)
+            If Znachenie = 0 Then MsgBox(NameMsgError & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
         End If
         Znachenie = PDFLib.CompressContent
-        If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
-        Znachenie = PDFLib.CompressImages(Colichestvo1)
-        If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
-        Znachenie = PDFLib.CompressFonts(Colichestvo1)
-        If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
+        If Znachenie = 0 Then MsgBox(NameMsgError & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
+        Znachenie = PDFLib.CompressImages(1)
+        If Znachenie = 0 Then MsgBox(NameMsgError & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
+        Znachenie = PDFLib.CompressFonts(1)
+        If Znachenie = 0 Then MsgBox(NameMsgError & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
         Znachenie = PDFLib.SaveToFile(PolniiPutFail)
-        If Znachenie = 0 Then MsgBox(NameMsgXline & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
+        If Znachenie = 0 Then MsgBox(NameMsgError & MSGNumberSystem000139 & PDFLib.LastErrorCode, MsgBoxStyle.Critical, NamePrograma)
         PDFLib.RemoveDocument(readFile)
         PDFLib.RemoveDocument(PDFLib.SelectedDocument)
 
@@ -36,9 +36,9 @@ Module ModulDeystvie
         On Error Resume Next
 
         Dim Output As String = FileName & FormatPDFA
-        Dim Compatibility As Integer = Colichestvo1
-        Dim Flags As Integer = Colichestvo0
-        PDFLib.TransformFile(FileName, Zera2, Output, Compatibility, Flags)
+        Dim Compatibility As Integer = 1
+        Dim Flags As Integer = 0
+        PDFLib.TransformFile(FileName, Password, Output, Compatibility, Flags)
 
     End Sub
 

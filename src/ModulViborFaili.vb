@@ -3,7 +3,7 @@ Module ModulViborFaili
 
 		On Error Resume Next
 
-		Call SubOtkritOknoDialogViborFail(FOknoNumberPDF.Tablica, "All files (*.*)|*.*")
+		Call SubOtkritOknoDialogViborFail(FOknoNumberPDF.Tablica, FilterAllFiles)
 
 		If FOknoNumberPDF.Tablica.Rows.Count = 0 Then Exit Sub
 
