@@ -25,10 +25,10 @@ Module ModulDataGridView
     Public Sub SubDeleteRows(ByVal Grid As DataGridView)
         On Error Resume Next
         If Grid.Rows.Count = 0 Then Exit Sub
-        Dim Detector As Integer = Grid.CurrentCell.ColumnIndex
+        Dim ColumnIndex As Integer = Grid.CurrentCell.ColumnIndex
         Dim ListIndex As New List(Of Integer) 'Выделенные ячейки.
         For i = 0 To Grid.Rows.Count - 1 'Собираем список номеров ячеек.
-            If Grid.Rows(i).Cells(Detector).Selected = True Then
+            If Grid.Rows(i).Cells(ColumnIndex).Selected = True Then
                 ListIndex.Add(i)
             End If
         Next
@@ -47,14 +47,14 @@ Module ModulDataGridView
     Public Sub SubUpRows(ByVal Grid As DataGridView)
         On Error Resume Next
         If Grid.Rows.Count = 0 Then Exit Sub
-        Dim Detector As Integer = Grid.CurrentCell.ColumnIndex
+        Dim ColumnIndex As Integer = Grid.CurrentCell.ColumnIndex
         ' A block already at the top cannot move, because the insert at index -1 would fail. The
         ' command does nothing instead.
         If Grid.CurrentCell.RowIndex = 0 Then Exit Sub
-        If Grid.Rows(0).Cells(Detector).Selected = True Then Exit Sub
+        If Grid.Rows(0).Cells(ColumnIndex).Selected = True Then Exit Sub
         Dim ListIndex As New List(Of Integer) 'Выделенные ячейки.
         For i = 0 To Grid.Rows.Count - 1 'Собираем список номеров ячеек.
-            If Grid.Rows(i).Cells(Detector).Selected = True Then
+            If Grid.Rows(i).Cells(ColumnIndex).Selected = True Then
                 ListIndex.Add(i)
             End If
         Next
@@ -70,11 +70,11 @@ Module ModulDataGridView
             Grid.Rows.Remove(Row)
             Grid.Rows.Insert(ListIndex(i) - 1, Row)
             ' The current cell follows the moved row, so it ends on the last one moved.
-            Grid.CurrentCell = Grid.Rows(ListIndex(i) - 1).Cells(Detector)
+            Grid.CurrentCell = Grid.Rows(ListIndex(i) - 1).Cells(ColumnIndex)
         Next
         ' Every moved row now sits at its old index minus one.
         For i = 0 To ListIndex.Count - 1
-            Grid.Rows(ListIndex(i) - 1).Cells(Detector).Selected = True
+            Grid.Rows(ListIndex(i) - 1).Cells(ColumnIndex).Selected = True
         Next
     End Sub
 
@@ -84,13 +84,13 @@ Module ModulDataGridView
     Public Sub SubDownRows(ByVal Grid As DataGridView)
         On Error Resume Next
         If Grid.Rows.Count = 0 Then Exit Sub
-        Dim Detector As Integer = Grid.CurrentCell.ColumnIndex
+        Dim ColumnIndex As Integer = Grid.CurrentCell.ColumnIndex
         ' A block already at the bottom cannot move, because the insert past the end would fail.
         If Grid.CurrentCell.RowIndex = Grid.RowCount - 1 Then Exit Sub
-        If Grid.Rows(Grid.RowCount - 1).Cells(Detector).Selected = True Then Exit Sub
+        If Grid.Rows(Grid.RowCount - 1).Cells(ColumnIndex).Selected = True Then Exit Sub
         Dim ListIndex As New List(Of Integer) 'Выделенные ячейки.
         For i = 0 To Grid.Rows.Count - 1 'Собираем список номеров ячеек.
-            If Grid.Rows(i).Cells(Detector).Selected = True Then
+            If Grid.Rows(i).Cells(ColumnIndex).Selected = True Then
                 ListIndex.Add(i)
             End If
         Next
@@ -103,11 +103,11 @@ Module ModulDataGridView
             Dim Row As DataGridViewRow = Grid.Rows(ListIndex(i))
             Grid.Rows.Remove(Row)
             Grid.Rows.Insert(ListIndex(i) + 1, Row)
-            Grid.CurrentCell = Grid.Rows(ListIndex(i) + 1).Cells(Detector)
+            Grid.CurrentCell = Grid.Rows(ListIndex(i) + 1).Cells(ColumnIndex)
         Next
         ' Every moved row now sits at its old index plus one.
         For i = ListIndex.Count - 1 To 0 Step -1
-            Grid.Rows(ListIndex(i) + 1).Cells(Detector).Selected = True
+            Grid.Rows(ListIndex(i) + 1).Cells(ColumnIndex).Selected = True
         Next
     End Sub
 
@@ -117,32 +117,32 @@ Module ModulDataGridView
     Public Sub SubFullUpRows(ByVal Grid As DataGridView)
         On Error Resume Next
         If Grid.Rows.Count = 0 Then Exit Sub
-        Dim Detector As Integer = Grid.CurrentCell.ColumnIndex
+        Dim ColumnIndex As Integer = Grid.CurrentCell.ColumnIndex
         If Grid.CurrentCell.RowIndex = 0 Then Exit Sub
-        If Grid.Rows(0).Cells(Detector).Selected = True Then Exit Sub
+        If Grid.Rows(0).Cells(ColumnIndex).Selected = True Then Exit Sub
         Dim ListIndex As New List(Of Integer) 'Выделенные ячейки.
         For i = 0 To Grid.Rows.Count - 1 'Собираем список номеров ячеек.
-            If Grid.Rows(i).Cells(Detector).Selected = True Then
+            If Grid.Rows(i).Cells(ColumnIndex).Selected = True Then
                 ListIndex.Add(i)
             End If
         Next
         Grid.ClearSelection()
         Grid.CurrentCell = Nothing
         ' Next free slot at the top. It grows by one per moved row.
-        Dim Detector2 As Integer = 0
+        Dim FreeIndex As Integer = 0
         ' Each selected index is at or above the slot it moves to. Removing it and inserting it
         ' higher only shifts the rows in between, so the selected indexes still to come stay
         ' valid. With rows 2 and 5 selected, row 2 goes to 0 and row 5, still at 5, goes to 1.
         For i = 0 To ListIndex.Count - 1
             Dim Row As DataGridViewRow = Grid.Rows(ListIndex(i))
             Grid.Rows.Remove(Row)
-            Grid.Rows.Insert(Detector2, Row)
-            Grid.CurrentCell = Grid.Rows(Detector2).Cells(Detector)
-            Detector2 += 1
+            Grid.Rows.Insert(FreeIndex, Row)
+            Grid.CurrentCell = Grid.Rows(FreeIndex).Cells(ColumnIndex)
+            FreeIndex += 1
         Next
         ' After the move the selected rows fill indexes 0 to count-1.
         For i = 0 To ListIndex.Count - 1
-            Grid.Rows(i).Cells(Detector).Selected = True
+            Grid.Rows(i).Cells(ColumnIndex).Selected = True
         Next
     End Sub
 
@@ -152,31 +152,31 @@ Module ModulDataGridView
     Public Sub SubFullDownRows(ByVal Grid As DataGridView)
         On Error Resume Next
         If Grid.Rows.Count = 0 Then Exit Sub
-        Dim Detector As Integer = Grid.CurrentCell.ColumnIndex
+        Dim ColumnIndex As Integer = Grid.CurrentCell.ColumnIndex
         If Grid.CurrentCell.RowIndex = Grid.RowCount - 1 Then Exit Sub
-        If Grid.Rows(Grid.RowCount - 1).Cells(Detector).Selected = True Then Exit Sub
+        If Grid.Rows(Grid.RowCount - 1).Cells(ColumnIndex).Selected = True Then Exit Sub
         Dim ListIndex As New List(Of Integer) 'Выделенные ячейки.
         For i = 0 To Grid.Rows.Count - 1 'Собираем список номеров ячеек.
-            If Grid.Rows(i).Cells(Detector).Selected = True Then
+            If Grid.Rows(i).Cells(ColumnIndex).Selected = True Then
                 ListIndex.Add(i)
             End If
         Next
         Grid.ClearSelection()
         Grid.CurrentCell = Nothing
         ' Next free slot at the bottom. It shrinks by one per moved row.
-        Dim Detector2 As Integer = Grid.Rows.Count - 1
+        Dim FreeIndex As Integer = Grid.Rows.Count - 1
         ' Rows are taken from the bottom up, so each removal leaves the smaller selected indexes
         ' unchanged.
         For i = ListIndex.Count - 1 To 0 Step -1 'Удаляем в обратном порядке.
             Dim Row As DataGridViewRow = Grid.Rows(ListIndex(i))
             Grid.Rows.Remove(Row)
-            Grid.Rows.Insert(Detector2, Row)
-            Grid.CurrentCell = Grid.Rows(Detector2).Cells(Detector)
-            Detector2 -= 1
+            Grid.Rows.Insert(FreeIndex, Row)
+            Grid.CurrentCell = Grid.Rows(FreeIndex).Cells(ColumnIndex)
+            FreeIndex -= 1
         Next
         ' The moved rows now fill the last ListIndex.Count rows.
         For i = ListIndex.Count - 1 To 0 Step -1
-            Grid.Rows(Grid.Rows.Count - 1 - i).Cells(Detector).Selected = True
+            Grid.Rows(Grid.Rows.Count - 1 - i).Cells(ColumnIndex).Selected = True
         Next
     End Sub
 
@@ -211,9 +211,8 @@ Module ModulDataGridView
     Public Sub SubSortColumnVklucit(ByVal Grid As DataGridView, ByVal Vklucit As Boolean)
         On Error Resume Next
         If Grid.Rows.Count = 0 Then Exit Sub
-        Dim ModeSort As Integer
-        ' 1 and 0 are the DataGridViewColumnSortMode values Automatic and NotSortable.
-        If Vklucit = True Then ModeSort = 1 Else ModeSort = 0
+        Dim ModeSort As DataGridViewColumnSortMode
+        If Vklucit = True Then ModeSort = DataGridViewColumnSortMode.Automatic Else ModeSort = DataGridViewColumnSortMode.NotSortable
         For Each column As DataGridViewColumn In Grid.Columns
             column.SortMode = ModeSort
         Next
@@ -469,7 +468,7 @@ Module ModulDataGridView
     ''' Like RowComparer5, except columns four and five compare as numbers instead of natural-order
     ''' text.
     ''' </summary>
-    Public Class RowComparer5YXXY
+    Public Class RowComparer5Numeric
         Implements IComparer
 
         Private Shared sortOrderModifier As Integer = 1
@@ -580,8 +579,8 @@ Module ModulDataGridView
             If String.IsNullOrEmpty(s4sort2) Or s4sort2 Is Nothing Then s4sort2 = ""
             If String.IsNullOrEmpty(s5sort1) Or s5sort1 Is Nothing Then s5sort1 = ""
             If String.IsNullOrEmpty(s5sort2) Or s5sort2 Is Nothing Then s5sort2 = ""
-            If String.IsNullOrEmpty(s6sort1) Or s5sort1 Is Nothing Then s6sort1 = ""
-            If String.IsNullOrEmpty(s6sort2) Or s5sort2 Is Nothing Then s6sort2 = ""
+            If String.IsNullOrEmpty(s6sort1) Or s6sort1 Is Nothing Then s6sort1 = ""
+            If String.IsNullOrEmpty(s6sort2) Or s6sort2 Is Nothing Then s6sort2 = ""
 
             Dim compareResult As Integer = StrCmpLogicalW(s1sort1, s1sort2)
             If compareResult = 0 Then

@@ -167,7 +167,7 @@ Public Class MainWindowTests
                         Global.NumberPDF.ModulDataGridView.SortStolbec3 = 2
                         Global.NumberPDF.ModulDataGridView.SortStolbec4 = 3
                         Global.NumberPDF.ModulDataGridView.SortStolbec5 = 4
-                        Dim Comparer As New Global.NumberPDF.ModulDataGridView.RowComparer5YXXY()
+                        Dim Comparer As New Global.NumberPDF.ModulDataGridView.RowComparer5Numeric()
                         Assert.True(Comparer.Compare(Grid.Rows(0), Grid.Rows(1)) < 0)
                         Assert.True(Comparer.Compare(Grid.Rows(1), Grid.Rows(0)) > 0)
                     End Sub)
