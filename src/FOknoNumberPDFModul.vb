@@ -134,12 +134,12 @@ Module FOknoNumberPDFModul
     End Function
 
     ' 1 -> A ... 26 -> Z, 27 -> AA, 28 -> BB
-    Public Function SubZamenaCifraText(ByVal Text As String) As String
+    Public Function FunctionZamenaCifraText(ByVal Text As String) As String
         On Error Resume Next
         Dim Chislo As Integer = 0
         Chislo = CInt(Text)
-        SubZamenaCifraText = ""
-        If Chislo > 0 Then SubZamenaCifraText = New String(ChrW(65 + (Chislo - 1) Mod 26), (Chislo - 1) \ 26 + 1)
+        FunctionZamenaCifraText = ""
+        If Chislo > 0 Then FunctionZamenaCifraText = New String(ChrW(65 + (Chislo - 1) Mod 26), (Chislo - 1) \ 26 + 1)
     End Function
 
     Public Sub SubZapolnitComboShrift()

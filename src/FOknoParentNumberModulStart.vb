@@ -264,7 +264,7 @@ Module FOknoParentNumberModulStart
             Return ArabToRoman(Nomer)
         End If
         If FOknoParentNumber.Option_TipTextBukva.Checked = True Then
-            Return SubZamenaCifraText(Nomer)
+            Return FunctionZamenaCifraText(Nomer)
         End If
         Return Nomer
     End Function

@@ -5,15 +5,6 @@ Module FOknoParentNumberModul
     Sub SubIzmenitKartinkaPoleText()
         On Error Resume Next
         With FOknoParentNumber
-            Dim PicLeft As Integer = .Image_Kartinka.Left
-            Dim PicTop As Integer = .Image_Kartinka.Top
-            Dim PicWidth As Integer = .Image_Kartinka.Width
-            Dim PicHeight As Integer = .Image_Kartinka.Height
-            Dim PoleLevoe As Integer = CDbl_Text(.Text_PoleLevoe.Text)
-            Dim PoleVerh As Integer = CDbl_Text(.Text_PoleVerh.Text)
-            Dim PolePravoe As Integer = CDbl_Text(.Text_PolePravoe.Text)
-            Dim PoleNiz As Integer = CDbl_Text(.Text_PoleNiz.Text)
-
             Dim LevoeLeft As Integer = 40
             Dim VerhTop As Integer = 40
             Dim PravoeWidth As Integer = 140
@@ -24,30 +15,30 @@ Module FOknoParentNumberModul
             .Shape_KartinkaPole.SetBounds(LevoeLeft, VerhTop, PravoeWidth, NizHeight)
 
             'ставим значение по умолчанию чтобы не угадывало предыдущее значение
-            Dim StepanicaTextString As String = ""
+            Dim StranicaTextString As String = ""
             If .Check_VsegoStranic.Checked Then
                 'и итоговое общее число страниц
                 If FOknoNumberPDF.Tablica.Rows.Count > 0 Then
-                    StepanicaTextString = FOknoNumberPDF.Tablica.Item(StolbecPageCount, FOknoNumberPDF.Tablica.CurrentCell.RowIndex).Value
+                    StranicaTextString = FOknoNumberPDF.Tablica.Item(StolbecPageCount, FOknoNumberPDF.Tablica.CurrentCell.RowIndex).Value
                 End If
             End If
             'и номер страницы ставим только такой какой есть
-            Dim StepanicaTextNumber As String = .Text_StartNomer.Text
+            Dim StranicaTextNumber As String = .Text_StartNomer.Text
             'и нужна пометка путем добавления текста к номеру страницы
             If .Check_VpisatNumberPage.Checked = False Then
-                StepanicaTextNumber = ""
+                StranicaTextNumber = ""
             End If
             'если выбраны римские цифры то заменяем и все варианты
             If .Option_TipTextRim.Checked Then
                 'заменить и номер страницы на римский
-                StepanicaTextNumber = ArabToRoman(StepanicaTextNumber)
+                StranicaTextNumber = ArabToRoman(StranicaTextNumber)
                 'и заменить комбинацию из двух страниц на римские комбинации (это не исправнено)
-                StepanicaTextString = ArabToRoman(StepanicaTextString)
+                StranicaTextString = ArabToRoman(StranicaTextString)
             End If 'римские
             'если выбраны буквы то заменяем
             If .Option_TipTextBukva.Checked Then
-                StepanicaTextNumber = SubZamenaCifraText(StepanicaTextNumber)
-                StepanicaTextString = SubZamenaCifraText(StepanicaTextString)
+                StranicaTextNumber = FunctionZamenaCifraText(StranicaTextNumber)
+                StranicaTextString = FunctionZamenaCifraText(StranicaTextString)
             End If
 
             'меняем шрифт на соответствующий
@@ -94,10 +85,10 @@ Module FOknoParentNumberModul
             .Label_KartinkaNomer.ForeColor = ChangeColorBrightness(.Picture_TextColor.BackColor, Prozrachnost)
 
             'делаем надпись
-            Dim MyString As String = PrefixText & StepanicaTextNumber & SuffixText & StepanicaTextString
+            Dim MyString As String = PrefixText & StranicaTextNumber & SuffixText & StranicaTextString
             .Label_KartinkaNomer.Text = MyString
             If .Check_OnlyPodlojka.Checked = True Then
-                .Label_KartinkaNomer.Text = ChrW(13) & ChrW(10)
+                .Label_KartinkaNomer.Text = vbCrLf
             End If
             'если текст с переносами то его обрабатываем
             Dim i As Integer
@@ -106,15 +97,15 @@ Module FOknoParentNumberModul
                 Dim TextArray
                 TextArray = Split(MyString, vbCrLf, , vbTextCompare) 'делаем масив
                 'находим самую длинную строку
-                Dim DlinaShorohodaText As Long
+                Dim DlinaMaxStroki As Long
                 For i = 0 To UBound(TextArray)
                     If i = 0 Then
                         TextFinal = TextFinal & TextArray(i)
                     Else
                         TextFinal = TextFinal & vbCrLf & TextArray(i)
                     End If
-                    If DlinaShorohodaText <= Len(TextArray(i)) Then
-                        DlinaShorohodaText = Len(TextArray(i))
+                    If DlinaMaxStroki <= Len(TextArray(i)) Then
+                        DlinaMaxStroki = Len(TextArray(i))
                         'объявляем для измерения строки картинки
                         .Label_KartinkaNomer.Text = (TextArray(i))
                         Call .Label_KartinkaNomer.Refresh()
@@ -131,13 +122,13 @@ Module FOknoParentNumberModul
                 ViravText = 3 '0011
             End If 'авто
             If FOknoParentNumber.Option_ViravTextLeft.Checked Then
-                ViravText = 16 '00010000
+                ViravText = ContentAlignment.MiddleLeft
             End If 'по левому краю
             If FOknoParentNumber.Option_ViravTextCentr.Checked Then
-                ViravText = 32 '00100000
+                ViravText = ContentAlignment.MiddleCenter
             End If 'по центру
             If FOknoParentNumber.Option_ViravTextRight.Checked Then
-                ViravText = 64 '01000000
+                ViravText = ContentAlignment.MiddleRight
             End If 'по правому краю
 
             Dim TextX As Integer
@@ -151,63 +142,63 @@ Module FOknoParentNumberModul
             'делаем разамещение текста по уголкам
             If .Option_TextPositionUgol.Checked Then
                 If .Option_UgolPravNiz.Checked Then
-                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleRight Or ContentAlignment.MiddleRight
+                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleRight
                     If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                     TextX = LevoeLeft + PravoeWidth - TextWidth - 1
                     TextY = VerhTop + NizHeight - TextHeight - 1
                     .Label_KartinkaNomer.SetBounds(TextX, TextY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
                 End If
                 If .Option_UgolPravCentr.Checked Then
-                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleRight Or ContentAlignment.MiddleRight
+                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleRight
                     If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                     TextX = LevoeLeft + PravoeWidth - TextWidth - 1
                     TextY = VerhTop + NizHeight / 2 - TextHeight / 2 - 1
                     .Label_KartinkaNomer.SetBounds(TextX, TextY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
                 End If
                 If .Option_UgolPravVerh.Checked Then
-                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleRight Or ContentAlignment.MiddleRight
+                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleRight
                     If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                     TextX = LevoeLeft + PravoeWidth - TextWidth - 1
                     TextY = VerhTop + 1
                     .Label_KartinkaNomer.SetBounds(TextX, TextY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
                 End If
                 If .Option_UgolCentrVerh.Checked Then
-                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleCenter Or ContentAlignment.MiddleCenter
+                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleCenter
                     If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                     TextX = LevoeLeft + PravoeWidth / 2 - TextWidth / 2
                     TextY = VerhTop + 1
                     .Label_KartinkaNomer.SetBounds(TextX, TextY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
                 End If
                 If .Option_UgolLevVerh.Checked Then
-                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleLeft Or ContentAlignment.MiddleLeft
+                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleLeft
                     If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                     TextX = LevoeLeft + 1
                     TextY = VerhTop + 1
                     .Label_KartinkaNomer.SetBounds(TextX, TextY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
                 End If
                 If .Option_UgolLevCentr.Checked Then
-                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleLeft Or ContentAlignment.MiddleLeft
+                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleLeft
                     If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                     TextX = LevoeLeft + 1
                     TextY = VerhTop + NizHeight / 2 - TextHeight / 2 - 1
                     .Label_KartinkaNomer.SetBounds(TextX, TextY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
                 End If
                 If .Option_UgolLevNiz.Checked Then
-                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleLeft Or ContentAlignment.MiddleLeft
+                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleLeft
                     If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                     TextX = LevoeLeft + 1
                     TextY = VerhTop + NizHeight - TextHeight - 1
                     .Label_KartinkaNomer.SetBounds(TextX, TextY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
                 End If
                 If .Option_UgolCentrNiz.Checked Then
-                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleCenter Or ContentAlignment.MiddleCenter
+                    .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleCenter
                     If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                     TextX = LevoeLeft + PravoeWidth / 2 - TextWidth / 2
                     TextY = VerhTop + NizHeight - TextHeight - 1
                     .Label_KartinkaNomer.SetBounds(TextX, TextY, 0, 0, BoundsSpecified.X Or BoundsSpecified.Y)
                 End If
             Else 'раземещение текста по сторонам
-                .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleCenter Or ContentAlignment.MiddleCenter
+                .Label_KartinkaNomer.TextAlign = ContentAlignment.MiddleCenter
                 If ViravText <> 3 Then .Label_KartinkaNomer.TextAlign = ViravText
                 If .Option_UgolPravNiz.Checked Then
                     TextX = LevoeLeft + PravoeWidth - TextWidth / 2
@@ -271,7 +262,7 @@ Module FOknoParentNumberModul
             blue = (255 - blue) * correctionFactor / 100 + blue
         End If
 
-        Return Color.FromArgb(CInt(color.A), red, green, blue)
+        Return Color.FromArgb(color.A, red, green, blue)
     End Function
 
 End Module
