@@ -39,7 +39,7 @@ Module FOknoParentLayerModulINI
             .Option_FileActiv.Checked = UniGetINI(PutINI, Sekciia, "Option_FileActiv.Checked", CStr(.Option_FileActiv.Checked))
             .Option_AllPage.Checked = UniGetINI(PutINI, Sekciia, "Option_AllPage.Checked", CStr(.Option_AllPage.Checked))
             .Option_ViborPage.Checked = UniGetINI(PutINI, Sekciia, "Option_ViborPage.Checked", CStr(.Option_ViborPage.Checked))
-            .Text_ViborPage.Text = UniGetINI(PutINI, Sekciia, "Text_ViborPage.Text", CStr(.Text_ViborPage.Text))
+            .Text_ViborPage.Text = UniGetINI(PutINI, Sekciia, "Text_ViborPage.Text", .Text_ViborPage.Text)
             .Option_VidimostON.Checked = UniGetINI(PutINI, Sekciia, "Option_VidimostON.Checked", CStr(.Option_VidimostON.Checked))
             .Option_VidimostOFF.Checked = UniGetINI(PutINI, Sekciia, "Option_VidimostOFF.Checked", CStr(.Option_VidimostOFF.Checked))
             .Option_ZablokON.Checked = UniGetINI(PutINI, Sekciia, "Option_ZablokON.Checked", CStr(.Option_ZablokON.Checked))
@@ -47,9 +47,9 @@ Module FOknoParentLayerModulINI
             .Option_LayerDelete.Checked = UniGetINI(PutINI, Sekciia, "Option_LayerDelete.Checked", CStr(.Option_LayerDelete.Checked))
             .Option_LayerPereimenovat.Checked = UniGetINI(PutINI, Sekciia, "Option_LayerPereimenovat.Checked", CStr(.Option_LayerPereimenovat.Checked))
             .Check_LayerALL.CheckState = UniGetINI(PutINI, Sekciia, "Check_LayerALL.CheckState", CStr(.Check_LayerALL.CheckState))
-            .Text_LayerName.Text = UniGetINI(PutINI, Sekciia, "Text_LayerName.Text", CStr(.Text_LayerName.Text))
-            .Text_LayerOldName.Text = UniGetINI(PutINI, Sekciia, "Text_LayerOldName.Text", CStr(.Text_LayerOldName.Text))
-            .Text_LayerNewName.Text = UniGetINI(PutINI, Sekciia, "Text_LayerNewName.Text", CStr(.Text_LayerNewName.Text))
+            .Text_LayerName.Text = UniGetINI(PutINI, Sekciia, "Text_LayerName.Text", .Text_LayerName.Text)
+            .Text_LayerOldName.Text = UniGetINI(PutINI, Sekciia, "Text_LayerOldName.Text", .Text_LayerOldName.Text)
+            .Text_LayerNewName.Text = UniGetINI(PutINI, Sekciia, "Text_LayerNewName.Text", .Text_LayerNewName.Text)
         End With
     End Sub
 End Module

@@ -67,9 +67,9 @@ Partial Public Class FOknoParentNumber
         On Error Resume Next
         Dim Znak As Short = Asc(e.KeyChar)
         If sender Is Text_ViborPage Then
-            Znak = CShort(ProverkaTolkoCifraTireMnogoZapitai(CType(sender.Text, String), Znak))
+            Znak = ProverkaTolkoCifraTireMnogoZapitai(sender.Text, Znak)
         Else
-            Znak = CShort(ProverkaTolkoCifraOdinZapitai(CType(sender.Text, String), Znak))
+            Znak = ProverkaTolkoCifraOdinZapitai(sender.Text, Znak)
         End If
         e.KeyChar = Chr(Znak)
         If Znak = 0 Then e.Handled = True
@@ -118,7 +118,7 @@ Partial Public Class FOknoParentNumber
     Private Sub Button_Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Start.Click, Button_StartSaveAs.Click, Button_Preview.Click
         On Error Resume Next
         If FOknoNumberPDF.Tablica.Rows.Count = 0 Then
-            MsgBox(FOknoNumberPDF.MSG0013.Text, CType(MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, MsgBoxStyle), NamePrograma)
+            MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, NamePrograma)
             Exit Sub
         End If
         Prervat = False

@@ -35,7 +35,7 @@ Public Class FOknoParentRotate
 
         Dim Znak As Short
         Znak = Asc(e.KeyChar)
-        Znak = CShort(ProverkaTolkoCifraTireMnogoZapitai(CType(sender.Text, String), Znak))
+        Znak = ProverkaTolkoCifraTireMnogoZapitai(sender.Text, Znak)
         e.KeyChar = Chr(Znak)
         If Znak = 0 Then
             e.Handled = True
@@ -45,7 +45,7 @@ Public Class FOknoParentRotate
     Private Sub Button_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Start.Click
         On Error Resume Next
         If FOknoNumberPDF.Tablica.Rows.Count = 0 Then
-            MsgBox(FOknoNumberPDF.MSG0013.Text, CType(MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, MsgBoxStyle), NamePrograma)
+            MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, NamePrograma)
             Exit Sub
         End If
         Prervat = False
@@ -55,7 +55,7 @@ Public Class FOknoParentRotate
     Private Sub Button_SaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_StartSaveAs.Click
         On Error Resume Next
         If FOknoNumberPDF.Tablica.Rows.Count = 0 Then
-            MsgBox(FOknoNumberPDF.MSG0013.Text, CType(MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, MsgBoxStyle), NamePrograma)
+            MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, NamePrograma)
             Exit Sub
         End If
         Prervat = False

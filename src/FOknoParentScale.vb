@@ -15,7 +15,7 @@ Public Class FOknoParentScale
     Private Sub Text_ViborPage_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Text_ViborPage.KeyPress
         On Error Resume Next
         Dim Znak As Short = Asc(e.KeyChar)
-        Znak = CShort(ProverkaTolkoCifraTireMnogoZapitai(CType(sender.Text, String), Znak))
+        Znak = ProverkaTolkoCifraTireMnogoZapitai(sender.Text, Znak)
         e.KeyChar = Chr(Znak)
         If Znak = 0 Then e.Handled = True
     End Sub
@@ -23,7 +23,7 @@ Public Class FOknoParentScale
     Private Sub Button_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Start.Click, Button_StartSaveAs.Click
         On Error Resume Next
         If FOknoNumberPDF.Tablica.Rows.Count = 0 Then
-            MsgBox(FOknoNumberPDF.MSG0013.Text, CType(MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, MsgBoxStyle), NamePrograma)
+            MsgBox(FOknoNumberPDF.MSG0013.Text, MsgBoxStyle.Exclamation + MsgBoxStyle.SystemModal + MsgBoxStyle.OkOnly, NamePrograma)
             Exit Sub
         End If
         Prervat = False

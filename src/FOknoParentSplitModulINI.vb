@@ -16,7 +16,7 @@ Module FOknoParentSplitModulINI
 
             UniWriteINI(putfile, osecia, c3("áƁŊƌŃŃŃƎŇƀţſƆƁƎŊſŒ", 5), CStr(.Option_AllPage.Checked))
             UniWriteINI(putfile, osecia, c3("šƣõűŗŉśũŃũŌűŦĹŚŇ", 6), CStr(.Option_ViborPage.Checked))
-            UniWriteINI(putfile, osecia, c3("ƢưſƣƯƽſƣĩƶŤſſŇĺŒŃŊŕſŋƺǴƻưũ", 7), CStr(.Text_ViborPage.Text))
+            UniWriteINI(putfile, osecia, c3("ƢưſƣƯƽſƣĩƶŤſſŇĺŒŃŊŕſŋƺǴƻưũ", 7), .Text_ViborPage.Text)
             '
             UniWriteINI(putfile, osecia, "⾀⾠⾥⾻⾼⾺⾆⾦⾻⾱⾭⾕⾯⾸⾸⾲⾱⾏⾱⾃⾄⾁", CStr(.Option_SplitOtdelnoPage.Checked))
             UniWriteINI(putfile, osecia, c3("೬಴ಯ೬Nಥ೯ಶ೫ಬಚ೬ೠ೴ೢ೬ೡ೴ಯಲ೯಩೧ೣ೥ಣ೧ೢ೬ಥ೥ಲ೮೭಴ರMಥಪಯ೧ಶ಴ೞA", 8), CStr(.Option_SplitNeChetniePage.Checked))
@@ -26,7 +26,7 @@ Module FOknoParentSplitModulINI
             UniWriteINI(putfile, osecia, c3("T಄ಏಌJಖಏ಄ಞಗಏಌ಄Iಂಉಀಒ಄ವ಄ಉ಄಍ಈಇಎ಄ಊ಄ಎ", 16), CStr(.Check_SplitScanPustoiPage.CheckState))
             UniWriteINI(putfile, osecia, c3("T಄ಏಌJಖಏ಄ಞಗ಄Tಎಊ಄ಎಋ಄ಋಏಌ", 26), CStr(.Check_SplitOneFile.CheckState))
             '
-            UniWriteINI(putfile, osecia, c3("0ǥũűŇūƱШBŨƱƣưŝŰƩŁŚŃŅA", 29), CStr(.Text_ProcentPicselPage.Text))
+            UniWriteINI(putfile, osecia, c3("0ǥũűŇūƱШBŨƱƣưŝŰƩŁŚŃŅA", 29), .Text_ProcentPicselPage.Text)
             UniWriteINI(putfile, osecia, c3("೬಴ಯಛಮ೭೵ಲೡ", 31), CStr(.Slider_KachestvoPicselPage.Value))
 
         End With
