@@ -33,7 +33,7 @@ Partial Class FOknoViewer
         Me.ControlViewerPDF.PageCount = 0
         Me.ControlViewerPDF.PathFile = Nothing
         Me.ControlViewerPDF.Stranica = 0
-        Me.ControlViewerPDF.Visible_Renamed = True
+        Me.ControlViewerPDF.Visible = True
         '
         'FOknoViewer
         '

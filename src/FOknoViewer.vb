@@ -4,10 +4,10 @@ Option Explicit On
 Friend Class FOknoViewer
     Inherits System.Windows.Forms.Form
 
-    Sub OknoProsmotrThumbo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Sub FOknoViewer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
-        Dim aFileINI As String = PutPapkaSaveOpenINI & "NumberPDF.ini"
-        Dim aRazdelini As String = "FormSetting"
+        Dim aFileINI As String = PutPapkaSaveOpenINI & kdmINI.FileINI
+        Dim aRazdelini As String = kdmINI.NameSekciiNastroiki
 
         If FOknoParentNastroika.Check_SaveKoordinatiOknoProsmotr.CheckState = CheckState.Checked Then
             Me.Width = UniGetINI(aFileINI, aRazdelini, "FOknoViewer_Width", "")
@@ -15,10 +15,7 @@ Friend Class FOknoViewer
         End If
     End Sub
 
-    Private Sub OknoProsmotrThumbo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim Cancel As Boolean = e.Cancel
-        Dim UnloadMode = e.CloseReason
-
+    Private Sub FOknoViewer_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
 
         ' Razmer okna pishetsia pri zakritii: posle zakritia okna ego uzhe ne prochitat'
@@ -30,7 +27,6 @@ Friend Class FOknoViewer
             .Enabled = True
         End With
 
-        e.Cancel = Cancel
     End Sub
     Sub SubStart(ByVal NomerStranica As String, ByVal Trumbo As Boolean)
         On Error Resume Next
@@ -50,7 +46,7 @@ Friend Class FOknoViewer
         End If
     End Sub
 
-    Private Sub OknoProsmotrThumbo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
+    Private Sub FOknoViewer_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         Select Case KeyAscii
             Case System.Windows.Forms.Keys.Escape

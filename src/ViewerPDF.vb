@@ -14,15 +14,6 @@ Public Class ViewerPDF
     Friend WithEvents ButtonVpered As New Button With {.Text = ">", .Dock = DockStyle.Right}
     Friend LabelStranica As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
 
-    Public Property Visible_Renamed As Boolean
-        Get
-            Return Visible
-        End Get
-        Set(ByVal value As Boolean)
-            Visible = value
-        End Set
-    End Property
-
     Public Sub New()
         Dim Panel As New Panel With {.Dock = DockStyle.Bottom, .Height = 30}
         Panel.Controls.AddRange({LabelStranica, ButtonNazad, ButtonVpered})
