@@ -12,7 +12,7 @@ Public Class FOknoNumberPDF
 #Region " Rabota s oknom "
 
     ' Funkcia sozdania progesa v panele zagolovka
-    Sub SubStartForMnumberPDF()
+    Sub SubStartFormNumberPDF()
         If ProverkaStartForma Then
             SubStartForma()
         End If
@@ -100,9 +100,7 @@ Public Class FOknoNumberPDF
     Private Sub Button_ViborSaveKuda_Click(sender As Object, e As EventArgs) Handles Button_ViborSaveKuda.Click
         On Error Resume Next 'обработка ошибок
         Dim PutDoFoldere As String = Me.Text_FolderSaveKuda.Text 'текущий путь
-        If System.IO.Directory.Exists(PutDoFoldere) Then
-            PutDoFoldere = PutDoFoldere
-        Else
+        If Not System.IO.Directory.Exists(PutDoFoldere) Then
             PutDoFoldere = "" 'обнуляю переменную
         End If
 

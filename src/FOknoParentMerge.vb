@@ -11,7 +11,7 @@ Public Class FOknoParentMerge
         Me.Show()
     End Sub
 
-    Private Sub Option_Delete_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option_ViborFile.CheckedChanged, Option_AllFile.CheckedChanged
+    Private Sub Vibor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Option_ViborFile.CheckedChanged, Option_AllFile.CheckedChanged
         On Error Resume Next
         If Option_ViborFile.Checked = True Then
             Me.Text_ViborPage.Enabled = True

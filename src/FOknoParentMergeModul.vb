@@ -23,8 +23,7 @@ Module FOknoParentMergeModul
 
             If FOknoParentMerge.Option_AllFile.Checked = True Then PDFLib.AddToFileList("NumberPDF_Group", PutFileList)
             If FOknoParentMerge.Option_ViborFile.Checked = True Then
-                Dim Proverka As Boolean = FunctionGetTolkoStranici(Index + 1)
-                If Proverka = True Then PDFLib.AddToFileList("NumberPDF_Group", PutFileList)
+                If FunctionGetTolkoStranici(Index + 1) = True Then PDFLib.AddToFileList("NumberPDF_Group", PutFileList)
             End If
         Next
 
@@ -67,11 +66,9 @@ Module FOknoParentMergeModul
         Dim SaveRazdel As String
         Dim SaveNameFile As String
         Dim SavePoliePut As String = Path.GetDirectoryName(PDFPolniiPutFail)
-        Dim SaveNazvanie As String = Path.GetFileNameWithoutExtension(PDFNameFile)
 
         NameSaveNewFile = "Merge"
 
-        Dim ParamKuda As Integer = ParamSaveAs.SaveKuda
         If ParamSaveAs.SaveKuda = 2 Then
             SavePoliePut = ParamSaveAs.FolderSaveKuda
 

@@ -114,7 +114,6 @@ Partial Public Class FOknoParentNumber
     Friend WithEvents Check_RamkaNiz As CheckBox
     Friend WithEvents Check_PodlojkaPoText As CheckBox
 
-#Region "Numbering job"
     Private Sub Button_Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Start.Click, Button_StartSaveAs.Click, Button_Preview.Click
         On Error Resume Next
         If FOknoNumberPDF.Tablica.Rows.Count = 0 Then
@@ -133,6 +132,5 @@ Partial Public Class FOknoParentNumber
         On Error Resume Next
         Prervat = True
     End Sub
-#End Region
 
 End Class

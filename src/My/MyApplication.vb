@@ -79,7 +79,7 @@ Partial Class MyApplication
         FOknoRGB.Hide()
 
         'Sozdat' panel' v zagolovke
-        FOknoNumberPDF.SubStartForMnumberPDF()
+        FOknoNumberPDF.SubStartFormNumberPDF()
 
         ' Nastroit' panel' nastroek
         FOknoParentNumber.SubStartForm()
