@@ -66,13 +66,13 @@ Module ModulViborFaili
 		Call SubShowThumbo()
 
 	End Sub
-	Public Sub SubOtkritOknoDialogViborFail(ByVal Grid As DataGridView, ByVal XYZ As String)
+	Public Sub SubOtkritOknoDialogViborFail(ByVal Grid As DataGridView, ByVal Filter As String)
 
 		On Error Resume Next
 
 		Dim openFD As New OpenFileDialog()
 		With openFD
-			.Filter = XYZ
+			.Filter = Filter
 			.Multiselect = True
 		End With
 		If openFD.ShowDialog() = DialogResult.OK Then
@@ -99,31 +99,31 @@ Module ModulViborFaili
 		On Error Resume Next
 
 		Dim Path As String
-		Dim PapkaName() As String
+		Dim Faili() As String
 
 		Path = ClassFolderSelectDialog.Show(FOknoNumberPDF.Handle, "", "").FileName
 
 		If Path = "" Then Exit Sub
 		If UnicodeNaitiPapku(Path) = False Then Exit Sub
 
-		Dim SL() As String = Filter.Split("|"c)
+		Dim Filtri() As String = Filter.Split("|"c)
 
-		Dim pdf As String
-		For Each pdf In SL
+		Dim Filtr As String
+		For Each Filtr In Filtri
 			If VlozeniiPapki = True Then
-				PapkaName = System.IO.Directory.GetFiles(Path, pdf, System.IO.SearchOption.AllDirectories)
+				Faili = System.IO.Directory.GetFiles(Path, Filtr, System.IO.SearchOption.AllDirectories)
 			Else
-				PapkaName = System.IO.Directory.GetFiles(Path, pdf, System.IO.SearchOption.TopDirectoryOnly)
+				Faili = System.IO.Directory.GetFiles(Path, Filtr, System.IO.SearchOption.TopDirectoryOnly)
 			End If
 			If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical, NamePrograma) : Exit Sub
 			FOknoNumberPDF.ProgressBar.Visible = True
-			FOknoNumberPDF.ProgressBar.Maximum = PapkaName.Length
-			For i = 0 To PapkaName.Length - 1
+			FOknoNumberPDF.ProgressBar.Maximum = Faili.Length
+			For i = 0 To Faili.Length - 1
 				FOknoNumberPDF.ProgressBar.Value = i
 				AddProgressText((i + 1 & "/" & FOknoNumberPDF.ProgressBar.Maximum))
 				Application.DoEvents()
 				Application.DoEvents()
-				Call SubVstavitStrokiVTablicu(System.IO.Path.GetFileName(PapkaName(i)), PapkaName(i))
+				Call SubVstavitStrokiVTablicu(System.IO.Path.GetFileName(Faili(i)), Faili(i))
 			Next
 			FOknoNumberPDF.ProgressBar.Value = 0
 			FOknoNumberPDF.ProgressBar.Visible = False
