@@ -24,14 +24,14 @@ Module FOknoNumberPDFModulSpisokFile
 
     Private Function FunctionDialogSaveFail(NameFile As String) As String
         On Error Resume Next
-        Dim MFOpenFileDialog As New SaveFileDialog
-        With MFOpenFileDialog
+        Dim MFSaveFileDialog As New SaveFileDialog
+        With MFSaveFileDialog
             .Filter = FilterAllFiles
             .FileName = NameFile
         End With
         FunctionDialogSaveFail = ""
-        If MFOpenFileDialog.ShowDialog() = DialogResult.OK Then
-            FunctionDialogSaveFail = MFOpenFileDialog.FileNames(0)
+        If MFSaveFileDialog.ShowDialog() = DialogResult.OK Then
+            FunctionDialogSaveFail = MFSaveFileDialog.FileNames(0)
         End If
     End Function
 
